@@ -1,0 +1,56 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lstvSecureFiles As System.Windows.Forms.ListView
+    Friend WithEvents chName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chStatus As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chFilename As System.Windows.Forms.ColumnHeader
+    Friend WithEvents mnuNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLine1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuAddList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAddFiles As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAddDirectory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLine2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuOpen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLine3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSaveAs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLine4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuRecentFilenames As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLine5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuShowStatusBar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuShowColumnHeaders As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAlwaysOnTop As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLine7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDeleteDeadFiles As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDeleteDuplicateFiles As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportBug As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLineReportBug As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItem7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuCheckForUpdates As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuAboutWindows As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents niSystemTray As System.Windows.Forms.NotifyIcon
+    Friend WithEvents txtLogs As System.Windows.Forms.TextBox
+    Friend WithEvents mnuRecentLists As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmSecureFiles As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuNew2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuStatusLock As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStatusIgnore As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDelete2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmLogs As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSelectAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmSysTray As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuAbout2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAboutWindows2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOpenWnd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuExit2 As System.Windows.Forms.ToolStripMenuItem
+End Class

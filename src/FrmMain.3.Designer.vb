@@ -1,0 +1,57 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tmrTimer As System.Windows.Forms.Timer
+    Friend WithEvents ttTooltop As System.Windows.Forms.ToolTip
+    Friend WithEvents mnuLine10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuLockLists As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents lstvDeleteFiles As System.Windows.Forms.ListView
+    Friend WithEvents chName2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chStatus2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chFilename2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents mnuSecureDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDeleteOnly As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWipeAndDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmDeleteFiles As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuNew3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As ToolStripSeparator
+    Friend WithEvents mnuDF_StatusIgnore As ToolStripMenuItem
+    Friend WithEvents mnuDF_StatusDeleteOnly As ToolStripMenuItem
+    Friend WithEvents mnuDF_StatusWipeAndDelete As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As ToolStripSeparator
+    Friend WithEvents mnuDelete3 As ToolStripMenuItem
+    Friend WithEvents mnuIgnore As ToolStripMenuItem
+    Friend WithEvents tmrMenuText As Timer
+    Friend WithEvents ToolStripMenuItem12 As ToolStripSeparator
+    Friend WithEvents mnuSectionSecureFiles As ToolStripMenuItem
+    Friend WithEvents mnuSectionDeleteFiles As ToolStripMenuItem
+    Friend WithEvents mnuSectionLogs As ToolStripMenuItem
+    Friend WithEvents mmMainMenu As MenuStrip
+    Friend WithEvents mnuFile As ToolStripMenuItem
+    Friend WithEvents mnuEdit As ToolStripMenuItem
+    Friend WithEvents mnuEngine As ToolStripMenuItem
+    Friend WithEvents mnuView As ToolStripMenuItem
+    Friend WithEvents mnuWindow As ToolStripMenuItem
+    Friend WithEvents mnuHelp As ToolStripMenuItem
+    Friend WithEvents HToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents HToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents HToolStripMenuItem2 As ToolStripMenuItem
+    Friend WithEvents HToolStripMenuItem3 As ToolStripMenuItem
+    Friend WithEvents HToolStripMenuItem4 As ToolStripMenuItem
+    Friend WithEvents HToolStripMenuItem5 As ToolStripMenuItem
+    Friend WithEvents mnuShowSearchField As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem13 As ToolStripSeparator
+    Friend WithEvents mnuOptions As ToolStripMenuItem
+    Friend WithEvents ilImages As ImageList
+    Friend WithEvents mnuOptions2 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem11 As ToolStripSeparator
+    Friend WithEvents mnuNewInstance As ToolStripMenuItem
+    Friend WithEvents pLogs As Panel
+    Friend WithEvents pSecureFiles As Panel
+    Friend WithEvents pDeleteFiles As Panel
+    Friend WithEvents pSide As Panel
+    Friend WithEvents pSP_Logs As Panel
+End Class

@@ -1,0 +1,52 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuStart2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStop2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLine11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuCenter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLineReg As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents pFileInfo As System.Windows.Forms.Panel
+    Friend WithEvents lblModified As System.Windows.Forms.Label
+    Friend WithEvents lblAccessed As System.Windows.Forms.Label
+    Friend WithEvents lblCreated As System.Windows.Forms.Label
+    Friend WithEvents lblSize As System.Windows.Forms.Label
+    Friend WithEvents lblDescription As System.Windows.Forms.Label
+    Friend WithEvents mnuShowFileInformationPanel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuShowSidePanel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents picCorner As System.Windows.Forms.PictureBox
+    Friend WithEvents mnuEncryptAndDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDF_StatusEncryptAndDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents picS_SecureFiles As System.Windows.Forms.PictureBox
+    Friend WithEvents picS_Logs As System.Windows.Forms.PictureBox
+    Friend WithEvents picS_ProgramSecurity As System.Windows.Forms.PictureBox
+    Friend WithEvents picS_DeleteFiles As System.Windows.Forms.PictureBox
+    Friend WithEvents picWnd As System.Windows.Forms.PictureBox
+    Friend WithEvents mnuStatusEncrypt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents picS_Monitoring As System.Windows.Forms.PictureBox
+    Friend WithEvents pSP_Monitoring As System.Windows.Forms.Panel
+    Friend WithEvents llMonitoring As System.Windows.Forms.Label
+    Friend WithEvents pMonitoring As System.Windows.Forms.Panel
+    Friend WithEvents mnuSectionMonitoring As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents scMonitoring As System.Windows.Forms.SplitContainer
+    Friend WithEvents txtMonitoring As System.Windows.Forms.TextBox
+    Friend WithEvents lstvDirectories As System.Windows.Forms.ListView
+    Friend WithEvents chDirectory As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chStatus4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents cmMonitoring As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuAddDirectory2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuMon_Enabled As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMon_Disabled As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDelete5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuValretia As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHomepage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnufsLockHomepage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuForum As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMonitoring As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMonitorLocation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblNoMonitoringLogs As System.Windows.Forms.Label
+    Friend WithEvents llNoSecureFiles As System.Windows.Forms.LinkLabel
+End Class
