@@ -7,6 +7,8 @@ Partial Public Class FrmMain
 
 #Region "Declaration"
 
+    ' The last hit position of the Logs search (InStr counts from 1; 0 after a miss).
+    Public iLastFoundPos As Integer
 
 #End Region
 

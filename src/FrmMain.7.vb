@@ -669,6 +669,47 @@ Partial Public Class FrmMain
 		End If
 	End Sub
 
+	''' <summary>
+	''' Brings the window up to date: the password menu, the status bar, the links shown over empty
+	''' sections and the file information panel. Also called by hand to do so at once.
+	''' </summary>
+	Public Sub tmrTimer_Tick(sender As System.Object, e As System.EventArgs) Handles tmrTimer.Tick
+		'EVENT HANDLER:  Timer > Timed Event
+		Dim lstvShown As ListView = Nothing
+
+		'PROTECTION MENU (mnuCreatePassword_Click picks its dialog by this text)
+		If strPassword = "" Then
+			mnuCreatePassword.Text = "&Create Password..."
+		Else
+			mnuCreatePassword.Text = "&Change Password..."
+		End If
+
+		'STATUS BAR
+		If bMenuMessageShown = False Then ssStatus.Text = "Status:  Ready..."
+
+		If mnuSectionSecureFiles.Checked Then lstvShown = lstvSecureFiles
+		If mnuSectionDeleteFiles.Checked Then lstvShown = lstvDeleteFiles
+		If mnuSectionMonitoring.Checked Then lstvShown = lstvDirectories
+		If mnuSectionProgramSecurity.Checked Then lstvShown = lstvPrograms
+
+		If lstvShown Is Nothing OrElse lstvShown.Items.Count = 0 Then
+			ssFilesInList.Text = "Files:  None"
+		Else
+			ssFilesInList.Text = "Files:  " & lstvShown.Items.Count
+		End If
+
+		'THE LINKS LIE OVER THEIR LIST OR TEXT BOX AND SHOW ONLY WHILE IT IS EMPTY
+		llNoSecureFiles.Visible = (lstvSecureFiles.Items.Count = 0)
+		llNoDeleteFiles.Visible = (lstvDeleteFiles.Items.Count = 0)
+		llNoDirectories.Visible = (lstvDirectories.Items.Count = 0)
+		llNoPrograms.Visible = (lstvPrograms.Items.Count = 0)
+		llNoLogs.Visible = (txtLogs.Text = "")
+		lblNoMonitoringLogs.Visible = (txtMonitoring.Text = "")
+
+		'FILE INFORMATION PANEL: ONLY FOR A FILE SELECTED IN A FILE SECTION
+		pFileInfo.Visible = mnuShowFileInformationPanel.Checked AndAlso (lstvShown Is lstvSecureFiles OrElse lstvShown Is lstvDeleteFiles) AndAlso ListView_isSelected(lstvShown)
+	End Sub
+
 #End Region
 
 #Region " Drag & Drop Support "

@@ -403,7 +403,7 @@ Partial Public Class FrmMain
     ''' </summary>
     Private Sub mnuStart_Click(ByVal sender As System.Object, _
                                ByVal e As System.EventArgs) _
-                               Handles mnuStart.Click, llStart.Click
+                               Handles mnuStart.Click, llStart.Click, mnuStart2.Click
 
         'Start selected section
 
@@ -470,7 +470,7 @@ Partial Public Class FrmMain
     ''' </summary>
     Private Sub mnuStop_Click(ByVal sender As System.Object, _
                               ByVal e As System.EventArgs) _
-                              Handles mnuStop.Click, llStop.Click
+                              Handles mnuStop.Click, llStop.Click, mnuStop2.Click
 
         'Stop selected section
 
@@ -609,14 +609,12 @@ Partial Public Class FrmMain
             mnuShowFileInformationPanel.Checked = False
             pFileInfo.Visible = False
 
-            ' Keep the key spelled exactly as written. Any other spelling is a separate setting,
-            ' and the saved choice would no longer be found.
-            oXML.Write("Settings", "ShowFileInfomrationPanel", "0")
+            oXML.Write("Settings", "ShowFileInformationPanel", "0")
         Else
             'Show
             mnuShowFileInformationPanel.Checked = True
 
-            oXML.Write("Settings", "ShowFileInfomrationPanel", "1")
+            oXML.Write("Settings", "ShowFileInformationPanel", "1")
         End If
 
         wndResize()

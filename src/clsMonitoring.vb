@@ -4,7 +4,7 @@ Public Class clsMonitoring
 
     Private WithEvents oWatcher As New FileSystemWatcher
     Private strLogs As String
-    Private strFilenames() As String
+    Private strFilenames() As String = {}
     Private bIncludeDeletedFilesInList As Boolean = False
 
     Private Delegate Sub CreatedEventHandler(ByVal FullPath As String)

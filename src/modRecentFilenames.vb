@@ -123,6 +123,28 @@ Partial Module modRecentFilenames
     End Sub
 
     ''' <summary>
+    ''' Builds the menu again from the settings: an item for each filled slot, named "RecentFilename" and
+    ''' its slot, which FrmMain.RecentFilename_Click reads back.
+    ''' </summary>
+    Public Sub RecentFilenames_Open()
+        Dim i As Integer
+        Dim strText As String
+        Dim oItem As ToolStripMenuItem
+
+        RecentFilenames_RemoveMenus()
+
+        For i = 1 To intMAXFILES
+            strText = oXML.Read("RecentFilenames", "Filename" & i, "")
+            If strText <> "" Then
+                oItem = New ToolStripMenuItem(Format(i, Number(intMAXFILES)) & "  " & strText)
+                oItem.Name = "RecentFilename" & i
+                AddHandler oItem.Click, AddressOf wndMain.RecentFilename_Click
+                wndMain.mnuRecentFilenames.DropDownItems.Add(oItem)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Returns one zero fewer than the number of digits in intMax, followed by "#". For example 30
     ''' gives "0#" and 100 gives "00#".
     ''' </summary>

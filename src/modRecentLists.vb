@@ -120,6 +120,28 @@ Partial Module modRecentLists
     End Sub
 
     ''' <summary>
+    ''' Builds the menu again from the settings: an item for each filled slot, named "RecentList" and
+    ''' its slot, which FrmMain.RecentList_Click reads back.
+    ''' </summary>
+    Public Sub RecentLists_Open()
+        Dim i As Integer
+        Dim strText As String
+        Dim oItem As ToolStripMenuItem
+
+        RecentLists_RemoveMenus()
+
+        For i = 1 To intMAXLISTS
+            strText = oXML.Read("RecentLists", "List" & i, "")
+            If strText <> "" Then
+                oItem = New ToolStripMenuItem(Format(i, Number(intMAXLISTS)) & "  " & strText)
+                oItem.Name = "RecentList" & i
+                AddHandler oItem.Click, AddressOf wndMain.RecentList_Click
+                wndMain.mnuRecentLists.DropDownItems.Add(oItem)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
     ''' For example 30 gives "0#" and 100 gives "00#".
     ''' </summary>
     Public Function Number(ByVal intMax As Integer) As String
