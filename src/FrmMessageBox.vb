@@ -1,7 +1,7 @@
 Public Class FrmMessageBox
 
 #Region " Expanded Areas "
-    Private Declare Function PlaySound Lib "winmm.dll" Alias "PlaySoundA" (ByRef lpszName As String, ByVal hModule As Integer, ByVal dwFlags As Integer) As Integer
+    Private Declare Function PlaySound Lib "winmm.dll" Alias "PlaySoundA" (ByVal lpszName As String, ByVal hModule As Integer, ByVal dwFlags As Integer) As Integer
     Private Const SND_PURGE As Integer = &H40
     Private Const SND_APPLICATION As Integer = &H80
     Private Const SND_ASYNC As Integer = &H1
