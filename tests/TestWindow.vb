@@ -35,6 +35,8 @@ Module TestWindow
             .strPassword = ""
             .bIsProtected = False
             .bAllowLogging = True
+            modMain.SetVersion()
+            modMain.Settings()
             .Show()
             .mnuSectionSecureFiles.PerformClick()
         End With
@@ -76,10 +78,10 @@ Module TestWindow
         For Each oForm As Form In Application.OpenForms
             If oForm.Modal AndAlso oForm.Visible Then oTop = oForm
         Next
-        If oTop Is Nothing OrElse oTop Is oInFlight OrElse oTop.GetType IsNot oAnswers.Peek.Key Then Exit Sub
+        If oTop Is Nothing OrElse oTop Is oInFlight OrElse Not oAnswers.Peek.Key.IsAssignableFrom(oTop.GetType) Then Exit Sub
 
         oInFlight = oTop
-        oAnswers.Dequeue.Value(oTop)
+        oAnswers.Dequeue.Value.Invoke(oTop)
         oInFlight = oPrevious
     End Sub
 
