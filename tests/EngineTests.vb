@@ -84,4 +84,19 @@ Public Class EngineTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub OptionsStartUpSettingStartsProgramEngine()
+        wndMain.wndAddProgram("sleep", "", "Enabled")
+        Answer(Of FrmOptions)(Sub(f)
+                                  f.chkStartUp_ProgramSecurity.Checked = True
+                                  f.bFinish.PerformClick()
+                              End Sub)
+        wndMain.mnuOptions.PerformClick()
+
+        modMain.StartUp()
+
+        Assert.True(wndMain.bPROGRAMS_ENGINE_Running)
+        Assert.Equal(1, wndMain.oKillProcessesList.Count)
+    End Sub
+
 End Class
