@@ -69,7 +69,7 @@ Module modControls
     End Sub
 
     Public Sub ListView_RemoveSelectedItems(ByVal lv As ListView)
-        For Each oItem As ListViewItem In lv.SelectedItems
+        For Each oItem As ListViewItem In lv.SelectedItems.Cast(Of ListViewItem).ToArray
             lv.Items.Remove(oItem)
         Next
     End Sub
