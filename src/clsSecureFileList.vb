@@ -76,8 +76,8 @@ Public Class clsSecureFileList
 
             For lInt1 = 0 To oFilenames.Count - 1
 
-                If CType(oFilenames(lInt1), System.IO.FileStream).Name.ToLower = strFilename.ToLower Then
-                    If Not System.IO.File.Exists(CType(oFilenames(lInt1), System.IO.FileStream).Name.ToLower) Then
+                If CType(oFilenames(lInt1), System.IO.FileStream).Name.ToLower = IO.Path.GetFullPath(strFilename).ToLower Then
+                    If Not System.IO.File.Exists(CType(oFilenames(lInt1), System.IO.FileStream).Name) Then
                         oFilenames.RemoveAt(lInt1)
                         Exit For
                     End If
@@ -199,7 +199,7 @@ Public Class clsSecureFileList
 
         Try
             For lInt1 = 0 To oFilenames.Count - 1
-                If CType(oFilenames.Item(lInt1), System.IO.FileStream).Name.ToLower = strFilename.ToLower Then
+                If CType(oFilenames.Item(lInt1), System.IO.FileStream).Name.ToLower = IO.Path.GetFullPath(strFilename).ToLower Then
                     Return True
                 End If
             Next

@@ -9,22 +9,36 @@ Public Class EngineTests
 
     <Fact>
     Public Sub SecureFilesEncryptsAndLocksThenGivesBackBytes()
-        Dim strFilename As String = NewFile("secret.txt", "the first bytes of the file")
+        Dim strFilename As String = NewFile("Secret.txt", "the first bytes of the file")
         Dim strLocked As String = NewFile("locked.txt")
+        Dim strDirectory As String = Path.Combine(strFolder, "Added Folder")
+        Dim strAdded As String = Path.Combine(strDirectory, "Added.txt")
 
+        Directory.CreateDirectory(strDirectory)
+        File.WriteAllText(strAdded, "a file of the folder")
         wndMain.sf_Add(strFilename)
         wndMain.sf_Add(strLocked)
         wndMain.lstvSecureFiles.Items(0).SubItems(1).Text = "Encrypt"
-        wndMain.mnuStart2.PerformClick()
+        oXML.Write("Defaults", "SecureFiles", "Encrypt")
+        wndMain.sf_AddDirectory(strDirectory)
+        ' An error box, if one opens, is closed so that the checks below fail instead of waiting.
+        Answer(Of FrmMessageBox)(Sub(f) f.Close())
 
-        Assert.True(wndMain.bSECURE_FILES_ENGINE_Running)
-        Assert.True(File_isLocked(strFilename))
-        Assert.True(File_isLocked(strLocked))
-        Assert.NotEqual(27L, New FileInfo(strFilename).Length)
+        For intRound As Integer = 1 To 2
+            wndMain.mnuStart2.PerformClick()
+            Assert.True(wndMain.bSECURE_FILES_ENGINE_Running)
+            Assert.True(File_isLocked(strFilename))
+            Assert.True(File_isLocked(strLocked))
+            Assert.True(File_isLocked(strAdded))
+            Assert.NotEqual(27L, New FileInfo(strFilename).Length)
 
-        wndMain.mnuStop2.PerformClick()
-        Assert.False(File_isLocked(strLocked))
-        Assert.Equal("the first bytes of the file", File.ReadAllText(strFilename))
+            wndMain.mnuStop2.PerformClick()
+            Assert.False(File_isLocked(strFilename))
+            Assert.False(File_isLocked(strLocked))
+            Assert.False(File_isLocked(strAdded))
+            Assert.Equal("the first bytes of the file", File.ReadAllText(strFilename))
+            Assert.Equal("a file of the folder", File.ReadAllText(strAdded))
+        Next
     End Sub
 
     <Fact>

@@ -15,7 +15,7 @@ Module TestWindow
     Private oInFlight As Form
 
     Public Sub Prepare()
-        strFolder = Path.Combine(Path.GetTempPath(), "fslock-test-" & Guid.NewGuid.ToString("N"))
+        strFolder = Path.Combine(Path.GetTempPath(), "fsLock-Test-" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(strFolder)
         oXML.Filename = Path.Combine(strFolder, "settings.xml")
         For Each strSetting As String In {"ShowWipeDeleteConfirmation", "ShowProgramSecurityStartConfirmation", "ShowRemoveFilesConfirmation", "RememberWindowPosition"}
