@@ -271,7 +271,7 @@ Partial Public Class FrmMain
         ' again.
         bIsProtected = False
 
-        If WindowState = FormWindowState.Minimized Then
+        If WindowState = FormWindowState.Minimized OrElse Not Visible Then
             ' A window minimized from maximized is restored maximized. Any other minimized window
             ' goes back to Normal.
             If bWasMinimized = True Then

@@ -51,6 +51,15 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub TrayOpenShowsWindowThatCloseHid()
+        wndMain.Close()
+        Assert.False(wndMain.Visible)
+
+        wndMain.mnuOpenWnd.PerformClick()
+        Assert.True(wndMain.Visible)
+    End Sub
+
+    <Fact>
     Public Sub TimerCountsRowsAndShowsLinksOfEmptySections()
         wndMain.tmrTimer_Tick(Nothing, EventArgs.Empty)
         Assert.True(wndMain.llNoSecureFiles.Visible)
