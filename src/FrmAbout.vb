@@ -174,6 +174,7 @@ Public Class FrmAbout
                 ' DarkBlue.
                 Dim lgBrush As New Drawing2D.LinearGradientBrush(myRectangle, System.Drawing.Color.LightSkyBlue, System.Drawing.Color.DarkBlue, Drawing2D.LinearGradientMode.Vertical)
                 e.Graphics.FillRectangle(lgBrush, myRectangle)
+                lgBrush.Dispose()
             End If
         Catch ex As Exception
             'Ignore any error, just don't paint it

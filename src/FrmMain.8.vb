@@ -198,6 +198,7 @@ Partial Public Class FrmMain
                                                                                Color.DarkBlue, _
                                                                                System.Drawing.Drawing2D.LinearGradientMode.BackwardDiagonal)
                 e.Graphics.FillRectangle(oBrush, oRect)
+                oBrush.Dispose()
             End If
 
         Catch ex As Exception

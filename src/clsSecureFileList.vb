@@ -8,6 +8,8 @@ Public Class clsSecureFileList
     Private oFilenames As New ArrayList
 
     Public Function Lock(ByVal strFilename As String, Optional ByVal bLock As Boolean = True) As Boolean
+        Dim oNewFile As System.IO.FileStream = Nothing
+
         Try
 
             ' Take cautionary steps
@@ -19,7 +21,7 @@ Public Class clsSecureFileList
                 Return False
             End If
 
-            Dim oNewFile As New System.IO.FileStream(strFilename, IO.FileMode.Open)
+            oNewFile = New System.IO.FileStream(strFilename, IO.FileMode.Open)
 
             If bLock = True Then
                 oNewFile.Lock(0, FileLen(strFilename))
@@ -29,6 +31,7 @@ Public Class clsSecureFileList
             Return True
 
         Catch ex As Exception
+            If oNewFile IsNot Nothing Then oNewFile.Close()
             Return False
         End Try
     End Function
@@ -78,13 +81,15 @@ Public Class clsSecureFileList
 
                 If CType(oFilenames(lInt1), System.IO.FileStream).Name.ToLower = IO.Path.GetFullPath(strFilename).ToLower Then
                     If Not System.IO.File.Exists(CType(oFilenames(lInt1), System.IO.FileStream).Name) Then
+                        CType(oFilenames(lInt1), System.IO.FileStream).Close()
                         oFilenames.RemoveAt(lInt1)
                         Exit For
                     End If
                     CType(oFilenames(lInt1), System.IO.FileStream).Unlock(0, FileLen(CType(oFilenames(lInt1), System.IO.FileStream).Name))
-                    CType(oFilenames(lInt1), System.IO.FileStream).Close()
 
+                    ' Without bRemove the file stays open and listed, only unlocked.
                     If bRemove = True Then
+                        CType(oFilenames(lInt1), System.IO.FileStream).Close()
                         oFilenames.RemoveAt(lInt1)
                     End If
                     Exit For
@@ -124,10 +129,11 @@ Public Class clsSecureFileList
             For lInt1 = 0 To oFilenames.Count - 1
                 If System.IO.File.Exists(CType(oFilenames(lInt1), System.IO.FileStream).Name) = True Then
                     CType(oFilenames(lInt1), System.IO.FileStream).Unlock(0, FileLen(CType(oFilenames(lInt1), System.IO.FileStream).Name))
-                    If bCloseFiles = True Then CType(oFilenames(lInt1), System.IO.FileStream).Close()
                 End If
+                If bCloseFiles = True Then CType(oFilenames(lInt1), System.IO.FileStream).Close()
             Next
-            oFilenames.Clear()
+            ' Files left open stay listed, so that LockAll can lock them again.
+            If bCloseFiles = True Then oFilenames.Clear()
 
             Return True
 
@@ -189,6 +195,7 @@ Public Class clsSecureFileList
             Return True
 
         Catch ex As Exception
+            FileClose(oFileHandle)
             Return False
         End Try
 

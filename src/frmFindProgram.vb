@@ -69,6 +69,7 @@ Public Class FrmFindProgram
                 ' take the process name in this case
                 lstProcesses.Items.Add(disk.ProcessName)
             End Try
+            disk.Dispose()
         Next
     End Sub
 #End Region

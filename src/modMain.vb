@@ -186,6 +186,12 @@ Module modMain
                 wndMain.WindowState = FormWindowState.Minimized
                 wndMain.Hide()
                 wndMain.wndShowSystemTrayWarning()
+                ' The loop runs without showing the window, and ends when the closed window is
+                ' disposed.
+                AddHandler wndMain.Disposed, Sub() Application.ExitThread()
+                Application.Run()
+                Destory()
+                Exit Sub
             End If
 
             ' Blocks until the main window closes. Destory runs after that.
@@ -430,7 +436,7 @@ Module modMain
         strList = oXML.Read("Settings", "LastUsed", "")
 
         ' One Try covers all three loads. An exception in one of them skips the ones after it, and
-        ' nothing is reported.
+        ' is reported.
         Try
             If strList <> "" Then
                 If File.Exists(strList) Then
@@ -463,7 +469,7 @@ Module modMain
                 o3 = Nothing
             End If
         Catch ex As Exception
-
+            wndMain.wndMessage("An error occured while while trying to open the lists." & vbNewLine & vbNewLine & ex.Message & vbNewLine, "Open Lists Error")
         End Try
     End Sub
 

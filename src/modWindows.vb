@@ -11,7 +11,7 @@ Module modWindows
     ' {Declarations
     '====================================================
     Private Declare Function ShellAbout Lib "Shell32.dll" Alias "ShellAboutA" (ByVal hWnd As Integer, ByVal szApp As String, ByVal szOtherStuff As String, ByVal hIcon As Integer) As Integer
-    Private Declare Function waveOutGetNumDevs Lib "winmm.dll" () As Long
+    Private Declare Function waveOutGetNumDevs Lib "winmm.dll" () As Integer
     Private Declare Function InternetGetConnectedState Lib "wininet" (ByRef lpdwFlags As Integer, ByVal dwReserved As Integer) As Boolean
     Public Function windows_isNetConnected() As Boolean
         '{----Summary
@@ -47,7 +47,7 @@ Module modWindows
         'Opens an Email Client and sets the Email Address and Subject Header
         '----}
 
-        Process.Start("mailto:" & strEmailAddress & "?SUBJECT=" & strEmailSubject)
+        Process.Start("mailto:" & strEmailAddress & "?SUBJECT=" & Uri.EscapeDataString(strEmailSubject))
     End Sub
     ''' <summary>
     ''' A minimized window saves nothing, so the last saved placement is kept.
