@@ -8,7 +8,7 @@ Public Class FrmOptions
     ''' </summary>
     Private Function SAVE() As Boolean
         ' Keys are written one at a time. If a write throws, the ones before it are already in the
-        ' file and the ones after it are skipped. bFinish_Click ignores the result.
+        ' file, the ones after it are skipped and False is returned, which bFinish_Click reports.
         Try
             oXML.Write("Settings", "ShowExitConfirmation", CInt(chkExitConfirmation.Checked).ToString)
             oXML.Write("Settings", "ShowSaveConfirmation", CInt(chkSaveConfirmation.Checked).ToString)
@@ -87,6 +87,7 @@ Public Class FrmOptions
             Else
                 wndMain.niSystemTray.Visible = False
             End If
+            Return True
         Catch ex As Exception
             Return False
         End Try
@@ -288,8 +289,12 @@ Public Class FrmOptions
 #Region "SAVE/CLOSE"
 
     Private Sub bFinish_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bFinish.Click
-        ' The settings file is written before Settings() is called.
-        SAVE()
+        ' The settings file is written before Settings() is called. A failed save keeps the window
+        ' open, so the user sees that the options were not all saved.
+        If SAVE() = False Then
+            wndMain.wndMessage("An error occured while while trying to save the options." & vbNewLine & vbNewLine & "This function will not continue." & vbNewLine, "Save Options Error")
+            Exit Sub
+        End If
         Settings()
         Me.Close()
     End Sub
