@@ -152,8 +152,8 @@ Partial Public Class FrmMain
 
                         If File_isLocked(strFilename) = False Then
                             oXEncrypt = New clsEncryption
-                            ' Encryption runs before the lock, and only the lock's result decides
-                            ' which message is logged.
+                            ' Encryption runs before the lock, and the lock's result decides which
+                            ' message is logged.
                             Call oXEncrypt.File(strFilename, clsEncryption.oFileStatus.EncryptFile, True, False)
 
                             If SECURE_LIST.Lock(strFilename, True) Then
@@ -161,6 +161,9 @@ Partial Public Class FrmMain
                                 Me.bMenuMessageShown = True
                                 Me.ssStatus.Text = strFilename & " was encrypted and secured."
                             Else
+                                ' A file that could not be locked is decrypted again, so only the
+                                ' files that Stop unlocks stay encrypted.
+                                Call oXEncrypt.File(strFilename, clsEncryption.oFileStatus.DecryptFile, True, False)
                                 logs_Write(strFilename & " could not be encrypted and secured.", True)
                                 Me.bMenuMessageShown = True
                                 Me.ssStatus.Text = strFilename & " could not be encrypted and secured."
@@ -233,6 +236,8 @@ NEXT_FILE:
             ' Unlock everything so that a start that failed part way does not leave some files
             ' locked. This call always shows its own errors, whatever bShowErrors was.
             SECURE_FILES_ENGINE_Stop(True, True)
+            Me.tmrTimer.Enabled = True
+            Me.tmrMenuText.Enabled = True
 
             Call logs_Write("The following error occured:  " & ex.Message, True)
         End Try
@@ -291,7 +296,10 @@ NEXT_FILE:
                             End If
 
                         Case "encrypt"
+                            ' Only a file that this run locked, and so encrypted, is decrypted.
                             If SECURE_LIST.Unlock(strFilename, True) = True Then
+                                oXEncrypt = New clsEncryption
+                                Call oXEncrypt.File(strFilename, clsEncryption.oFileStatus.DecryptFile, True, False)
                                 logs_Write(strFilename & " was decrypted and unsecured.", True)
                                 Me.bMenuMessageShown = True
                                 Me.ssStatus.Text = strFilename & " was decrypted and unsecured."
@@ -300,9 +308,6 @@ NEXT_FILE:
                                 Me.bMenuMessageShown = True
                                 Me.ssStatus.Text = strFilename & " could not be decrypted and unsecured."
                             End If
-                            oXEncrypt = New clsEncryption
-                            ' Decryption runs after Unlock, whatever Unlock returned.
-                            Call oXEncrypt.File(strFilename, clsEncryption.oFileStatus.DecryptFile, True, False)
 
                         Case Else ' If it's set to ignore
                             logs_Write(strFilename & " was ignored.", True)
@@ -337,8 +342,9 @@ NEXT_FILE:
 
         Dim oDialog As System.Windows.Forms.DialogResult
 
-        ' When StartSecureFilesEngineOnFileDrop is off, the engine starts at once with no prompt.
-        ' When it is on, the engine starts only if the confirmation is enabled and answered Yes.
+        ' When StartSecureFilesEngineOnFileDrop is off, the engine is not started. When it is on,
+        ' the engine starts after a Yes to the confirmation, or at once when the confirmation is
+        ' turned off.
         If oXML.Read("Settings", "StartSecureFilesEngineOnFileDrop", "1") Then
             If oXML.Read("Settings", "ShowSecureFilesEngineStartOnDropConfirmation", "1") Then
                 strMessage = "The files you dragged and dropped have been added, but the engine is not currently running." & vbNewLine & vbNewLine
@@ -360,16 +366,16 @@ NEXT_FILE:
                         SECURE_FILES_ENGINE_Start(ENGINE_HowToStart.Normal, True)
                     End If
                 End If
-            End If
-        Else
-            If oXML.Read("Engine", "StartNormally", "1") Then
-                SECURE_FILES_ENGINE_Start(ENGINE_HowToStart.Normal, True)
-            ElseIf oXML.Read("Engine", "StartMinimized", "0") Then
-                SECURE_FILES_ENGINE_Start(ENGINE_HowToStart.Minimize, True)
-            ElseIf oXML.Read("Engine", "StartInSystemTray", "0") Then
-                SECURE_FILES_ENGINE_Start(ENGINE_HowToStart.SystemTray, True)
             Else
-                SECURE_FILES_ENGINE_Start(ENGINE_HowToStart.Normal, True)
+                If oXML.Read("Engine", "StartNormally", "1") Then
+                    SECURE_FILES_ENGINE_Start(ENGINE_HowToStart.Normal, True)
+                ElseIf oXML.Read("Engine", "StartMinimized", "0") Then
+                    SECURE_FILES_ENGINE_Start(ENGINE_HowToStart.Minimize, True)
+                ElseIf oXML.Read("Engine", "StartInSystemTray", "0") Then
+                    SECURE_FILES_ENGINE_Start(ENGINE_HowToStart.SystemTray, True)
+                Else
+                    SECURE_FILES_ENGINE_Start(ENGINE_HowToStart.Normal, True)
+                End If
             End If
         End If
     End Sub
@@ -413,6 +419,18 @@ NEXT_FILE:
         End If
     End Function
 
+    ''' <summary>
+    ''' Secures a file added while the engine runs, as the start does: with the status Encrypt it
+    ''' is encrypted first, and decrypted again when it cannot be locked.
+    ''' </summary>
+    Public Sub sf_Lock(ByVal strFilename As String)
+        Dim oXEncrypt As New clsEncryption
+        Dim bEncrypt As Boolean = oXML.Read("Defaults", "SecureFiles", "Lock").ToLower = "encrypt"
+
+        If bEncrypt Then Call oXEncrypt.File(strFilename, clsEncryption.oFileStatus.EncryptFile, True, False)
+        If SECURE_LIST.Lock(strFilename, True) = False AndAlso bEncrypt Then Call oXEncrypt.File(strFilename, clsEncryption.oFileStatus.DecryptFile, True, False)
+    End Sub
+
     Public Sub sf_AddDirectory(ByRef strDirectory As String)
         Dim strFilename As String
 
@@ -428,10 +446,10 @@ NEXT_FILE:
                 If strDirectory & "\" & strFilename <> oXML.Filename Then
                     System.Windows.Forms.Application.DoEvents()
                     If sf_Add(strDirectory & "\" & strFilename) = True Then
-                        ' A file added while the engine runs is locked at once, but it is not
-                        ' encrypted here, even when its status is Encrypt.
+                        ' A file added while the engine runs is secured at once, and encrypted
+                        ' first when its status is Encrypt.
                         If bSECURE_FILES_ENGINE_Running = True Then
-                            SECURE_LIST.Lock(strDirectory & "\" & strFilename, True)
+                            sf_Lock(strDirectory & "\" & strFilename)
                         End If
                     End If
                 End If
@@ -614,6 +632,10 @@ NEXT_FILE:
                 End If
             End If
         Catch ex As Exception
+            Me.ssProgress.Visible = False
+            Me.tmrTimer.Enabled = True
+            Me.tmrMenuText.Enabled = True
+
             strMessage = "An error occured while while trying to delete/wipe the files." & vbNewLine & vbNewLine
             strMessage = strMessage & "This function will not continue." & vbNewLine
             wndMessage(strMessage, "Delete/Wipe Files Error")
@@ -622,7 +644,7 @@ NEXT_FILE:
         End Try
     End Sub
 
-    Public Function df_Add(ByVal strFilename As String, Optional ByVal strStatus As String = "Wipe & Delete") As Boolean
+    Public Function df_Add(ByVal strFilename As String, Optional ByVal strStatus As String = "") As Boolean
         Dim oListItem As ListViewItem
 
         ' Same duplicate, lock and extension rules as sf_Add, checked against the delete list.
@@ -634,8 +656,7 @@ NEXT_FILE:
                 Dim strDefaultStatus As String
                 strDefaultStatus = oXML.Read("Defaults", "DeleteFiles", "Wipe & Delete")
 
-                ' The Defaults setting is used only when a caller passes "" explicitly; omitting
-                ' the argument gives "Wipe & Delete".
+                ' The Defaults setting is used when a caller passes "" or omits the argument.
                 If strStatus = "" Then strStatus = strDefaultStatus
 
                 ' Image index 3 marks delete entries; secure entries use 0.
@@ -675,11 +696,11 @@ NEXT_FILE:
                         System.Windows.Forms.Application.DoEvents()
                         ' Only if the file is not currently in the secure files list do we add it to the files to wipe list...
                         If SECURE_LIST.Find(strDirectory & "\" & strFilename) = False Then
-                            df_Add(strDirectory & "\" & strFilename, "Wipe & Delete")
+                            df_Add(strDirectory & "\" & strFilename)
                         End If
                     Else
                         System.Windows.Forms.Application.DoEvents()
-                        df_Add(strDirectory & "\" & strFilename, "Wipe & Delete")
+                        df_Add(strDirectory & "\" & strFilename)
                     End If
                 End If
             End If

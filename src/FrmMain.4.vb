@@ -72,7 +72,9 @@ Partial Public Class FrmMain
                 Me.wndMessage(strErrMsg, "Start Engine Error")
             End If
 
-            Me.SECURE_FILES_ENGINE_Stop(True, True)
+            Me.MONITORING_ENGINE_Stop(True)
+            Me.tmrTimer.Enabled = True
+            Me.tmrMenuText.Enabled = True
             Me.logs_Write("The following error occured:  " & ex.Message, True)
         End Try
     End Sub
@@ -110,7 +112,8 @@ Partial Public Class FrmMain
         Dim strMsg As String
         Dim dResult As DialogResult
 
-        ' With this setting off, the engine is started directly and no confirmation is shown.
+        ' With this setting off, the engine is not started. With it on, the engine starts after a
+        ' Yes to the confirmation, or directly when the confirmation is turned off.
         If CBool(oXML.Read("Settings", "StartMonitoringEngineOnFileDrop", "1")) = True Then
             If CBool(oXML.Read("Settings", "ShowMonitoringEngineStartOnDropConfirmation", "1")) = True Then
                 strMsg = "The directories you dragged and dropped have been added, but the engine is not currently running." & vbNewLine & vbNewLine
@@ -138,20 +141,19 @@ Partial Public Class FrmMain
                         Me.MONITORING_ENGINE_Start(ENGINE_HowToStart.Normal, True)
                     End If
                 End If
-            End If
-
-        Else
-            If CBool(oXML.Read("Engine", "StartNormally", "1")) = True Then
-                Me.MONITORING_ENGINE_Start(ENGINE_HowToStart.Normal, True)
-
-            ElseIf CBool(oXML.Read("Engine", "StartMinimized", "0")) = True Then
-                Me.MONITORING_ENGINE_Start(ENGINE_HowToStart.Minimize, True)
-
-            ElseIf CBool(oXML.Read("Engine", "StartInSystemTray", "0")) = True Then
-                Me.MONITORING_ENGINE_Start(ENGINE_HowToStart.SystemTray, True)
-
             Else
-                Me.MONITORING_ENGINE_Start(ENGINE_HowToStart.Normal, True)
+                If CBool(oXML.Read("Engine", "StartNormally", "1")) = True Then
+                    Me.MONITORING_ENGINE_Start(ENGINE_HowToStart.Normal, True)
+
+                ElseIf CBool(oXML.Read("Engine", "StartMinimized", "0")) = True Then
+                    Me.MONITORING_ENGINE_Start(ENGINE_HowToStart.Minimize, True)
+
+                ElseIf CBool(oXML.Read("Engine", "StartInSystemTray", "0")) = True Then
+                    Me.MONITORING_ENGINE_Start(ENGINE_HowToStart.SystemTray, True)
+
+                Else
+                    Me.MONITORING_ENGINE_Start(ENGINE_HowToStart.Normal, True)
+                End If
             End If
         End If
     End Sub
@@ -327,7 +329,9 @@ Partial Public Class FrmMain
                 Me.wndMessage(strErrMsg, "Start Engine Error")
             End If
 
-            Me.SECURE_FILES_ENGINE_Stop(True, True)
+            Me.PROGRAMS_ENGINE_Stop(True)
+            Me.tmrTimer.Enabled = True
+            Me.tmrMenuText.Enabled = True
             Me.logs_Write("The following error occured:  " & ex.Message, True)
         End Try
     End Sub
@@ -364,7 +368,8 @@ Partial Public Class FrmMain
         Dim strMsg As String
         Dim dResult As DialogResult
 
-        ' With this setting off, the engine is started directly and no confirmation is shown.
+        ' With this setting off, the engine is not started. With it on, the engine starts after a
+        ' Yes to the confirmation, or directly when the confirmation is turned off.
         If CBool(oXML.Read("Settings", "StartProgramSecurityEngineOnFileDrop", "1")) = True Then
             If CBool(oXML.Read("Settings", "ShowProgramSecurityEngineStartOnDropConfirmation", "1")) = True Then
                 strMsg = "The directories you dragged and dropped have been added, but the engine is not currently running." & vbNewLine & vbNewLine
@@ -390,20 +395,19 @@ Partial Public Class FrmMain
                         Me.PROGRAMS_ENGINE_Start(ENGINE_HowToStart.Normal, True)
                     End If
                 End If
-            End If
-
-        Else
-            If CBool(oXML.Read("Engine", "StartNormally", "1")) = True Then
-                Me.PROGRAMS_ENGINE_Start(ENGINE_HowToStart.Normal, True)
-
-            ElseIf CBool(oXML.Read("Engine", "StartMinimized", "0")) = True Then
-                Me.PROGRAMS_ENGINE_Start(ENGINE_HowToStart.Minimize, True)
-
-            ElseIf CBool(oXML.Read("Engine", "StartInSystemTray", "0")) = True Then
-                Me.PROGRAMS_ENGINE_Start(ENGINE_HowToStart.SystemTray, True)
-
             Else
-                Me.PROGRAMS_ENGINE_Start(ENGINE_HowToStart.Normal, True)
+                If CBool(oXML.Read("Engine", "StartNormally", "1")) = True Then
+                    Me.PROGRAMS_ENGINE_Start(ENGINE_HowToStart.Normal, True)
+
+                ElseIf CBool(oXML.Read("Engine", "StartMinimized", "0")) = True Then
+                    Me.PROGRAMS_ENGINE_Start(ENGINE_HowToStart.Minimize, True)
+
+                ElseIf CBool(oXML.Read("Engine", "StartInSystemTray", "0")) = True Then
+                    Me.PROGRAMS_ENGINE_Start(ENGINE_HowToStart.SystemTray, True)
+
+                Else
+                    Me.PROGRAMS_ENGINE_Start(ENGINE_HowToStart.Normal, True)
+                End If
             End If
         End If
     End Sub
@@ -672,7 +676,7 @@ Partial Public Class FrmMain
             ' With more than one file selected, only the total size is shown and the date labels
             ' are cleared.
             If ListViewName.SelectedItems.Count > 1 Then
-                Dim lngSize As Integer = 0
+                Dim lngSize As Long = 0
                 Dim strSize As String
                 Dim strFile As String
                 ' Sizes are summed over every selected row, read from disk through the path in
@@ -680,7 +684,7 @@ Partial Public Class FrmMain
                 For i = 0 To ListViewName.Items.Count - 1
                     If ListViewName.Items(i).Selected = True Then
                         strFile = ListViewName.Items(i).SubItems(2).Text
-                        lngSize += CInt(FileLen(strFile))
+                        lngSize += FileLen(strFile)
                     End If
                 Next i
 

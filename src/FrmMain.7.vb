@@ -94,7 +94,7 @@ Partial Public Class FrmMain
 		FORM.ShowDialog()
 
 		'UNLOAD THE FORM
-		FORM = Nothing
+		FORM.Dispose()
 	End Sub
     Private Sub mnuAbout_Click(sender As System.Object, e As System.EventArgs) Handles mnuAbout.Click, mnuAbout2.Click
         'EVENT HANDLER:  Help > About fsLock
@@ -104,7 +104,7 @@ Partial Public Class FrmMain
         FORM.ShowDialog()
 
         'UNLOAD THE FORM
-        FORM = Nothing
+        FORM.Dispose()
 
     End Sub
     Private Sub mnuAboutWindows_Click(sender As System.Object, e As System.EventArgs) Handles mnuAboutWindows.Click, mnuAboutWindows2.Click
@@ -182,7 +182,7 @@ Partial Public Class FrmMain
 					Dim FILENAME As String = strFiles(INDEX_NUMBER)
 
 					'IS THE CURRENT INDEX FILENAME AN ACTUAL FILE OR A DIRECTORY?
-					If File_Extension(FILENAME).ToLower.Trim <> "" Then
+					If System.IO.Directory.Exists(FILENAME) = False Then
 						'THIS IS AN ACTUAL FILE, AND NOT A DIRECTORY
 
 						'IF THE FILE IS THE SAME AS THE ONE WE ARE WORKING WITH, OR OUR APPLICATIONS XML CONFIGURATION FILE, THEN DO NOT ADD
@@ -196,7 +196,7 @@ Partial Public Class FrmMain
                                 ' Locking happens only when sf_Add returns True while the secure
                                 ' files engine is running. When sf_Add returns False, nothing is
                                 ' locked here.
-                                SECURE_LIST.Lock(FILENAME, True)
+                                sf_Lock(FILENAME)
                             End If
 						End If
 					ElseIf System.IO.Directory.Exists(FILENAME) = True Then
@@ -204,9 +204,8 @@ Partial Public Class FrmMain
 						sf_AddDirectory(FILENAME)
 
 
-						' This branch is reached only for paths without an extension that exist as
-						' directories. An extensionless path that is not a directory is skipped
-						' without a message. CBool turns the stored text into a flag: "1" gives
+						' This branch is reached only for dropped directories, whatever their name.
+						' CBool turns the stored text into a flag: "1" gives
 						' True and "0" gives False. Text that is neither a number nor True/False
 						' throws, lands in the Catch and stops the rest of the drop.
 						If CBool(oXML.Read("Settings", "DoRecursiveDirectoryScan", "0")) = True Then
@@ -737,15 +736,15 @@ Partial Public Class FrmMain
 				'NOW ADD THE FILE TO THE LIST
 
 				'IS THE CURRENT INDEX FILENAME AN ACTUAL FILE OR A DIRECTORY?
-				If File_Extension(FILENAME).ToLower.Trim <> "" Then
+				If System.IO.Directory.Exists(FILENAME) = False Then
 					'THIS IS AN ACTUAL FILE, AND NOT A DIRECTORY
 
 					'IF THE FILE IS THE SAME AS THE ONE WE ARE WORKING WITH, OR OUR APPLICATIONS XML CONFIGURATION FILE, THEN DO NOT ADD
 					If FILENAME <> strOpenedFilename AndAlso FILENAME <> oXML.Filename Then
 						' While the secure files engine is running, a file already found in
 						' SECURE_LIST is left out of the delete list. When the engine is not
-						' running, every file is added without that check. Dropped files always
-						' get the status "Wipe & Delete". DoEvents in both branches lets the
+						' running, every file is added without that check. Dropped files get the
+						' default status of the options. DoEvents in both branches lets the
 						' window repaint between files. It also lets other handlers, such as
 						' another drop or a menu click, run in the middle of this loop.
 						If bSECURE_FILES_ENGINE_Running Then
@@ -756,22 +755,21 @@ Partial Public Class FrmMain
 							'IS THE FILE ALREADY IN THE SECURE FILES LIST?
                             If Not SECURE_LIST.Find(FILENAME) Then
                                 'NO, ADD IT TO THE LIST AS PER USUAL
-                                df_Add(FILENAME, "Wipe & Delete")
+                                df_Add(FILENAME)
                             End If
 						Else
 							'LETS ADD SOME SENSE TO THIS PROGRAM RESPONSIVE NATURE...CHECK FOR OTHER WINDOWS MESSAGES BEFORE CONTINUING
 							System.Windows.Forms.Application.DoEvents()
 
 							'NOW ADD THE FILE TO THE LIST
-                            df_Add(FILENAME, "Wipe & Delete")
+                            df_Add(FILENAME)
 						End If
 					End If
 				Else
 					'ADD THE DIRECTORY TO THE LIST
 					df_AddDirectory(FILENAME)
 
-					' Every dropped path without an extension reaches df_AddDirectory above,
-					' without the Directory.Exists test used by the secure files drop. The CBool
+					' Every dropped directory, whatever its name, reaches df_AddDirectory above. The CBool
 					' rule matches the secure files drop: "1" is True, "0" is False, and other
 					' text throws into the Catch.
 					If CBool(oXML.Read("Settings", "DoRecursiveDirectoryScan", "0")) = True Then
@@ -875,7 +873,7 @@ Partial Public Class FrmMain
 		FORM.ShowDialog()
 
 		'UNLOAD THE FORM
-		FORM = Nothing
+		FORM.Dispose()
 	End Sub
 
 #End Region
@@ -908,6 +906,7 @@ Partial Public Class FrmMain
 				'LETS SHOW OUR FORM
 				Dialog = .ShowDialog
 			End With
+			FORM.Dispose()
 
 			'SPAWN A NEW INSTANCE IF THE USER CHOOSES YES
 			If Dialog = windows.Forms.DialogResult.Yes Then
@@ -963,6 +962,7 @@ Partial Public Class FrmMain
 				Dim r As New Rectangle(0, 0, pSide.Width, (pSide.Height + (pSide.Height / 2)))
 				Dim b As New System.Drawing.Drawing2D.LinearGradientBrush(r, Color.LightSkyBlue, Color.DarkBlue, Drawing2D.LinearGradientMode.Vertical)
 				e.Graphics.FillRectangle(b, r)
+				b.Dispose()
 			End If
 		Catch ex As Exception
 			'DO NOTHING WITH ERROR
@@ -979,6 +979,7 @@ Partial Public Class FrmMain
 				' running diagonally instead of top to bottom.
 				Dim b As New System.Drawing.Drawing2D.LinearGradientBrush(r, Color.LightSkyBlue, Color.DarkBlue, Drawing2D.LinearGradientMode.BackwardDiagonal)
 				e.Graphics.FillRectangle(b, r)
+				b.Dispose()
 			End If
 		Catch ex As Exception
 			'DO NOTHING WITH ERROR

@@ -73,8 +73,8 @@ Public Class FrmAddProgram
             Dim oItem As New clsKillProcess
 
             If rbEnabled.Checked Then
-                If File_Extension(txtName.Text) = "" Then
-                    oItem.ProcessName = txtName.Text.Trim.ToLower & "." & File_Extension(txtName.Text).Trim.ToLower
+                If File_Extension(txtName.Text) <> "" Then
+                    oItem.ProcessName = File_OnlyFilename(txtName.Text.Trim).ToLower & "." & File_Extension(txtName.Text).Trim.ToLower
                 Else
                     oItem.ProcessName = txtName.Text.Trim.ToLower
                 End If
@@ -129,7 +129,7 @@ Public Class FrmAddProgram
 
         End With
 
-        frmProcess = Nothing
+        frmProcess.Dispose()
 
     End Sub
 

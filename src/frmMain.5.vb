@@ -181,6 +181,7 @@ Partial Public Class FrmMain
 
             pSecureFiles.Top = pTop.Top + pTop.Height + 16
             pDeleteFiles.Top = pTop.Top + pTop.Height + 16
+            pMonitoring.Top = pTop.Top + pTop.Height + 16
             pProgramSecurity.Top = pTop.Top + pTop.Height + 16
             pLogs.Top = pTop.Top + pTop.Height + 16
 
@@ -415,6 +416,8 @@ Partial Public Class FrmMain
         Dim strText As String
         Dim strValueToFind As String = "RecentList", strName As String, Index As String, strFilename As String
 
+        If wndCheckProtection(False) = Windows.Forms.DialogResult.No Then Exit Sub
+
         Try
             strName = CType(sender, ToolStripMenuItem).Name
             ' The index is whatever follows "RecentList" in the menu item's name. For example,
@@ -448,6 +451,8 @@ Partial Public Class FrmMain
         Dim strText As String
         Dim strValueToFind As String = "RecentFilename"
 
+        If wndCheckProtection(False) = Windows.Forms.DialogResult.No Then Exit Sub
+
         Try
             Dim strName As String = CType(sender, ToolStripMenuItem).Name
             ' "RecentFilename2" gives "2", which reads key "Filename2" under "RecentFilenames".
@@ -462,21 +467,21 @@ Partial Public Class FrmMain
                         Application.DoEvents()
                         ' A file is locked immediately only if it was really added and the engine
                         ' is running. Otherwise it is only listed.
-                        If sf_Add(strFilename) = True AndAlso bSECURE_FILES_ENGINE_Running = True Then SECURE_LIST.Lock(strFilename, True)
+                        If sf_Add(strFilename) = True AndAlso bSECURE_FILES_ENGINE_Running = True Then sf_Lock(strFilename)
                     End If
                 Else
                     ' Every section other than Secure Files sends the file to the Delete Files
-                    ' list with "Wipe & Delete", including Program Security, where this menu is
-                    ' enabled.
+                    ' list with the default status of the options, including Program Security,
+                    ' where this menu is enabled.
                     If strFilename <> strOpenedFilename AndAlso strFilename <> oXML.Filename Then
                         If bSECURE_FILES_ENGINE_Running = True Then
                             Application.DoEvents()
                             ' While the engine is running, a file already in the secure list is
                             ' not queued for wiping.
-                            If SECURE_LIST.Find(strFilename) = False Then df_Add(strFilename, "Wipe & Delete")
+                            If SECURE_LIST.Find(strFilename) = False Then df_Add(strFilename)
                         Else
                             Application.DoEvents()
-                            df_Add(strFilename, "Wipe & Delete")
+                            df_Add(strFilename)
                         End If
                     End If
                 End If
@@ -572,7 +577,7 @@ Partial Public Class FrmMain
 
                         If strFilename <> strOpenedFilename AndAlso strFilename <> oXML.Filename Then
                             Application.DoEvents()
-                            If sf_Add(strFilename) = True AndAlso bSECURE_FILES_ENGINE_Running = True Then SECURE_LIST.Lock(strFilename, True)
+                            If sf_Add(strFilename) = True AndAlso bSECURE_FILES_ENGINE_Running = True Then sf_Lock(strFilename)
                         End If
                     Next
                 ElseIf mnuSectionDeleteFiles.Checked = True Then
@@ -580,10 +585,10 @@ Partial Public Class FrmMain
                         If strFilename <> strOpenedFilename AndAlso strFilename <> oXML.Filename Then
                             If bSECURE_FILES_ENGINE_Running = True Then
                                 Application.DoEvents()
-                                If SECURE_LIST.Find(strFilename) = False Then df_Add(strFilename, "Wipe & Delete")
+                                If SECURE_LIST.Find(strFilename) = False Then df_Add(strFilename)
                             Else
                                 Application.DoEvents()
-                                df_Add(strFilename, "Wipe & Delete")
+                                df_Add(strFilename)
                             End If
                         End If
                     Next

@@ -92,6 +92,15 @@ Public Class ListTests
         wndMain.lstvSecureFiles.Items(1).Selected = True
         Assert.Equal("Size: 5 KB", wndMain.lblSize.Text)
         Assert.Equal("", wndMain.lblModified.Text)
+
+        For Each oItem As ListViewItem In wndMain.lstvSecureFiles.Items
+            Using oStream As New FileStream(oItem.SubItems(2).Text, FileMode.Open)
+                oStream.SetLength(1536L * 1024 * 1024)
+            End Using
+        Next
+        wndMain.lstvSecureFiles.Items(1).Selected = False
+        wndMain.lstvSecureFiles.Items(1).Selected = True
+        Assert.Equal("Size: 3 GB", wndMain.lblSize.Text)
     End Sub
 
     <Fact>
@@ -165,6 +174,13 @@ Public Class ListTests
         RecentLists_Clear()
         RecentLists_Save(strGone)
         RecentLists_Save(strList)
+
+        wndMain.strPassword = "secret"
+        wndMain.bIsProtected = True
+        Answer(Of FrmEnterPassword)(Sub(f) f.bClose.PerformClick())
+        wndMain.mnuRecentLists.DropDownItems("RecentList1").PerformClick()
+        Assert.Equal(0, wndMain.lstvSecureFiles.Items.Count)
+        wndMain.bIsProtected = False
 
         wndMain.mnuRecentLists.DropDownItems("RecentList1").PerformClick()
         Assert.Equal(1, wndMain.lstvSecureFiles.Items.Count)
