@@ -73,6 +73,7 @@ Partial Public Class FrmMain
             End If
 
             Me.MONITORING_ENGINE_Stop(True)
+            Me.ssProgress.Visible = False
             Me.tmrTimer.Enabled = True
             Me.tmrMenuText.Enabled = True
             Me.logs_Write("The following error occured:  " & ex.Message, True)
@@ -330,6 +331,7 @@ Partial Public Class FrmMain
             End If
 
             Me.PROGRAMS_ENGINE_Stop(True)
+            Me.ssProgress.Visible = False
             Me.tmrTimer.Enabled = True
             Me.tmrMenuText.Enabled = True
             Me.logs_Write("The following error occured:  " & ex.Message, True)
