@@ -199,7 +199,7 @@ Partial Public Class FrmMain
                                 sf_Lock(FILENAME)
                             End If
 						End If
-					ElseIf System.IO.Directory.Exists(FILENAME) = True Then
+					Else
 						'ADD TO DIRECTORY LIST
 						sf_AddDirectory(FILENAME)
 
@@ -769,9 +769,9 @@ Partial Public Class FrmMain
 					'ADD THE DIRECTORY TO THE LIST
 					df_AddDirectory(FILENAME)
 
-					' Every dropped directory, whatever its name, reaches df_AddDirectory above. The CBool
-					' rule matches the secure files drop: "1" is True, "0" is False, and other
-					' text throws into the Catch.
+					' Every dropped directory, whatever its name, reaches df_AddDirectory above.
+					' The CBool rule matches the secure files drop: "1" is True, "0" is False,
+					' and other text throws into the Catch.
 					If CBool(oXML.Read("Settings", "DoRecursiveDirectoryScan", "0")) = True Then
 						Dim strDir As String
 
