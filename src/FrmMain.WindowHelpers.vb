@@ -1,7 +1,5 @@
-Imports fsLock.ComponentFactory.Krypton.Toolkit
 Imports System.IO
 Imports System.Diagnostics
-Imports fsLock.FileSystemEnumerator
 Imports System.Runtime.InteropServices
 
 Partial Public Class FrmMain
