@@ -101,7 +101,7 @@ Public Class FrmAbout
         ' The recipient is the label text, so editing llEmail changes where mail is sent.
         windows_OpenEmail(Me.llEmail.Text, "fsLock")
     End Sub
-    Private Sub PictureBox2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picLogo.Click
+    Private Sub picLogo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picLogo.Click
         '{----Summary
         'Close this form - Don't click on icon and then try send to Paint!!!
         '----}

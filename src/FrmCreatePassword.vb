@@ -18,34 +18,34 @@ Public Class FrmCreatePassword
     ''' Checks run in order: first field empty, second empty, too short, mismatch. Each failure
     ''' shows a message, focuses a field and exits before any setting is written.
     ''' </summary>
-    Private Sub bSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bFinish.Click
-        Dim i As String
+    Private Sub bFinish_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bFinish.Click
+        Dim strMessage As String
         If txtPassword1.Text = "" Then
-            i = "You have not entered a password into the first field." & vbCrLf & vbCrLf
-            i = i & "This function will not continue." & vbCrLf
-            wndMain.wndMessage(i, "Create Password Error")
+            strMessage = "You have not entered a password into the first field." & vbCrLf & vbCrLf
+            strMessage = strMessage & "This function will not continue." & vbCrLf
+            wndMain.wndMessage(strMessage, "Create Password Error")
             txtPassword1.Focus()
             Exit Sub
         End If
         If txtPassword2.Text = "" Then
-            i = "You have not entered a password into the second field." & vbCrLf & vbCrLf
-            i = i & "This function will not continue." & vbCrLf
-            wndMain.wndMessage(i, "Create Password Error")
+            strMessage = "You have not entered a password into the second field." & vbCrLf & vbCrLf
+            strMessage = strMessage & "This function will not continue." & vbCrLf
+            wndMain.wndMessage(strMessage, "Create Password Error")
             txtPassword2.Focus()
             Exit Sub
         End If
         ' Four characters pass this check; only three or fewer are rejected.
         If Len(txtPassword1.Text) < 4 Or Len(txtPassword2.Text) < 4 Then
-            i = "The password you use must be longer than 4 characters." & vbCrLf & vbCrLf
-            i = i & "This function will not continue." & vbCrLf
-            wndMain.wndMessage(i, "Create Password Error")
+            strMessage = "The password you use must be longer than 4 characters." & vbCrLf & vbCrLf
+            strMessage = strMessage & "This function will not continue." & vbCrLf
+            wndMain.wndMessage(strMessage, "Create Password Error")
             txtPassword1.Focus()
             Exit Sub
         End If
         If txtPassword1.Text <> txtPassword2.Text Then
-            i = "The passwords you have entered do not match." & vbCrLf & vbCrLf
-            i = i & "This function will not continue." & vbCrLf
-            wndMain.wndMessage(i, "Create Password Error")
+            strMessage = "The passwords you have entered do not match." & vbCrLf & vbCrLf
+            strMessage = strMessage & "This function will not continue." & vbCrLf
+            wndMain.wndMessage(strMessage, "Create Password Error")
             txtPassword1.Focus()
             Exit Sub
         End If

@@ -96,7 +96,7 @@ Partial Class FrmMain
 		Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator
 		Me.mnuSelectAll = New System.Windows.Forms.ToolStripMenuItem
 		Me.tmrTimer = New System.Windows.Forms.Timer(Me.components)
-		Me.ttTooltop = New System.Windows.Forms.ToolTip(Me.components)
+		Me.ttToolTip = New System.Windows.Forms.ToolTip(Me.components)
 		Me.llProtect = New System.Windows.Forms.LinkLabel
 		Me.llOptions = New System.Windows.Forms.LinkLabel
 		Me.llStop = New System.Windows.Forms.LinkLabel
@@ -494,7 +494,7 @@ Partial Class FrmMain
 		Me.lstvSecureFiles.SmallImageList = Me.ilImages
 		Me.lstvSecureFiles.TabIndex = 2
 		Me.lstvSecureFiles.TabStop = False
-		Me.ttTooltop.SetToolTip(Me.lstvSecureFiles, "Drop files here")
+		Me.ttToolTip.SetToolTip(Me.lstvSecureFiles, "Drop files here")
 		Me.lstvSecureFiles.UseCompatibleStateImageBehavior = False
 		Me.lstvSecureFiles.View = System.Windows.Forms.View.Details
 		'
@@ -729,7 +729,7 @@ Partial Class FrmMain
 		Me.lstvDeleteFiles.SmallImageList = Me.ilImages
 		Me.lstvDeleteFiles.TabIndex = 4
 		Me.lstvDeleteFiles.TabStop = False
-		Me.ttTooltop.SetToolTip(Me.lstvDeleteFiles, "Drop files here")
+		Me.ttToolTip.SetToolTip(Me.lstvDeleteFiles, "Drop files here")
 		Me.lstvDeleteFiles.UseCompatibleStateImageBehavior = False
 		Me.lstvDeleteFiles.View = System.Windows.Forms.View.Details
 		'
@@ -863,7 +863,7 @@ Partial Class FrmMain
 		Me.llProtect.TabStop = True
 		Me.llProtect.Text = "Protect"
 		Me.llProtect.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-		Me.ttTooltop.SetToolTip(Me.llProtect, "Start protection mode")
+		Me.ttToolTip.SetToolTip(Me.llProtect, "Start protection mode")
 		Me.llProtect.VisitedLinkColor = System.Drawing.Color.Black
 		'
 		'llOptions
@@ -880,7 +880,7 @@ Partial Class FrmMain
 		Me.llOptions.TabStop = True
 		Me.llOptions.Text = "Options"
 		Me.llOptions.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-		Me.ttTooltop.SetToolTip(Me.llOptions, "View available options")
+		Me.ttToolTip.SetToolTip(Me.llOptions, "View available options")
 		Me.llOptions.VisitedLinkColor = System.Drawing.Color.Black
 		'
 		'llStop
@@ -897,7 +897,7 @@ Partial Class FrmMain
 		Me.llStop.TabStop = True
 		Me.llStop.Text = "Stop"
 		Me.llStop.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-		Me.ttTooltop.SetToolTip(Me.llStop, "Stop the engine")
+		Me.ttToolTip.SetToolTip(Me.llStop, "Stop the engine")
 		Me.llStop.VisitedLinkColor = System.Drawing.Color.Black
 		'
 		'llStart
@@ -914,7 +914,7 @@ Partial Class FrmMain
 		Me.llStart.TabStop = True
 		Me.llStart.Text = "Start"
 		Me.llStart.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-		Me.ttTooltop.SetToolTip(Me.llStart, "Start the engine")
+		Me.ttToolTip.SetToolTip(Me.llStart, "Start the engine")
 		Me.llStart.VisitedLinkColor = System.Drawing.Color.Black
 		'
 		'pSecureFiles
@@ -926,7 +926,7 @@ Partial Class FrmMain
 		Me.pSecureFiles.Name = "pSecureFiles"
 		Me.pSecureFiles.Size = New System.Drawing.Size(320, 312)
 		Me.pSecureFiles.TabIndex = 10
-		Me.ttTooltop.SetToolTip(Me.pSecureFiles, "Drop files here")
+		Me.ttToolTip.SetToolTip(Me.pSecureFiles, "Drop files here")
 		'
 		'llNoSecureFiles
 		'
@@ -942,7 +942,7 @@ Partial Class FrmMain
 			"directory of files to the list." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(You can also drag and drop files from window" & _
 			"s explorer onto this window)"
 		Me.llNoSecureFiles.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-		Me.ttTooltop.SetToolTip(Me.llNoSecureFiles, "Drop files here")
+		Me.ttToolTip.SetToolTip(Me.llNoSecureFiles, "Drop files here")
 		Me.llNoSecureFiles.VisitedLinkColor = System.Drawing.Color.Blue
 		'
 		'pDeleteFiles
@@ -954,7 +954,7 @@ Partial Class FrmMain
 		Me.pDeleteFiles.Name = "pDeleteFiles"
 		Me.pDeleteFiles.Size = New System.Drawing.Size(320, 312)
 		Me.pDeleteFiles.TabIndex = 9
-		Me.ttTooltop.SetToolTip(Me.pDeleteFiles, "Drop files here")
+		Me.ttToolTip.SetToolTip(Me.pDeleteFiles, "Drop files here")
 		'
 		'llNoDeleteFiles
 		'
@@ -970,7 +970,7 @@ Partial Class FrmMain
 			"directory of files to the list." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(You can also drag and drop files from window" & _
 			"s explorer onto this window)"
 		Me.llNoDeleteFiles.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-		Me.ttTooltop.SetToolTip(Me.llNoDeleteFiles, "Drop files here")
+		Me.ttToolTip.SetToolTip(Me.llNoDeleteFiles, "Drop files here")
 		Me.llNoDeleteFiles.VisitedLinkColor = System.Drawing.Color.Blue
 		'
 		'lstvDirectories
@@ -989,7 +989,7 @@ Partial Class FrmMain
 		Me.lstvDirectories.SmallImageList = Me.ilImages
 		Me.lstvDirectories.TabIndex = 8
 		Me.lstvDirectories.TabStop = False
-		Me.ttTooltop.SetToolTip(Me.lstvDirectories, "Click item to see details")
+		Me.ttToolTip.SetToolTip(Me.lstvDirectories, "Click item to see details")
 		Me.lstvDirectories.UseCompatibleStateImageBehavior = False
 		Me.lstvDirectories.View = System.Windows.Forms.View.Details
 		'
@@ -1056,7 +1056,7 @@ Partial Class FrmMain
 		Me.pMonitoring.Name = "pMonitoring"
 		Me.pMonitoring.Size = New System.Drawing.Size(328, 344)
 		Me.pMonitoring.TabIndex = 41
-		Me.ttTooltop.SetToolTip(Me.pMonitoring, "Drop directories here")
+		Me.ttToolTip.SetToolTip(Me.pMonitoring, "Drop directories here")
 		'
 		'llNoDirectories
 		'
@@ -1071,7 +1071,7 @@ Partial Class FrmMain
 			"enu to add new directories to the list." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(You can also drag and drop directories fr" & _
 			"om windows explorer onto this window)"
 		Me.llNoDirectories.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-		Me.ttTooltop.SetToolTip(Me.llNoDirectories, "Drop directories here")
+		Me.ttToolTip.SetToolTip(Me.llNoDirectories, "Drop directories here")
 		Me.llNoDirectories.VisitedLinkColor = System.Drawing.Color.Blue
 		'
 		'scMonitoring
@@ -1120,7 +1120,7 @@ Partial Class FrmMain
 		Me.txtMonitoring.Size = New System.Drawing.Size(272, 88)
 		Me.txtMonitoring.TabIndex = 0
 		Me.txtMonitoring.TabStop = False
-		Me.ttTooltop.SetToolTip(Me.txtMonitoring, "Drop directories here")
+		Me.ttToolTip.SetToolTip(Me.txtMonitoring, "Drop directories here")
 		'
 		'lstvPrograms
 		'
@@ -1137,7 +1137,7 @@ Partial Class FrmMain
 		Me.lstvPrograms.SmallImageList = Me.ilImages
 		Me.lstvPrograms.TabIndex = 7
 		Me.lstvPrograms.TabStop = False
-		Me.ttTooltop.SetToolTip(Me.lstvPrograms, "Drop programs here")
+		Me.ttToolTip.SetToolTip(Me.lstvPrograms, "Drop programs here")
 		Me.lstvPrograms.UseCompatibleStateImageBehavior = False
 		Me.lstvPrograms.View = System.Windows.Forms.View.Details
 		'
@@ -1210,7 +1210,7 @@ Partial Class FrmMain
 		Me.pProgramSecurity.Name = "pProgramSecurity"
 		Me.pProgramSecurity.Size = New System.Drawing.Size(512, 280)
 		Me.pProgramSecurity.TabIndex = 38
-		Me.ttTooltop.SetToolTip(Me.pProgramSecurity, "Drop programs here")
+		Me.ttToolTip.SetToolTip(Me.pProgramSecurity, "Drop programs here")
 		'
 		'llNoPrograms
 		'
@@ -1225,7 +1225,7 @@ Partial Class FrmMain
 			"nu to add new programs to the list." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(You can also drag and drop programs fro" & _
 			"m windows explorer onto this window)"
 		Me.llNoPrograms.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-		Me.ttTooltop.SetToolTip(Me.llNoPrograms, "Drop programs here")
+		Me.ttToolTip.SetToolTip(Me.llNoPrograms, "Drop programs here")
 		Me.llNoPrograms.VisitedLinkColor = System.Drawing.Color.Blue
 		'
 		'picS_Monitoring
@@ -1238,7 +1238,7 @@ Partial Class FrmMain
 		Me.picS_Monitoring.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
 		Me.picS_Monitoring.TabIndex = 10
 		Me.picS_Monitoring.TabStop = False
-		Me.ttTooltop.SetToolTip(Me.picS_Monitoring, "Monitors specific file locations for changes.")
+		Me.ttToolTip.SetToolTip(Me.picS_Monitoring, "Monitors specific file locations for changes.")
 		'
 		'pSP_Monitoring
 		'
@@ -1248,7 +1248,7 @@ Partial Class FrmMain
 		Me.pSP_Monitoring.Name = "pSP_Monitoring"
 		Me.pSP_Monitoring.Size = New System.Drawing.Size(152, 32)
 		Me.pSP_Monitoring.TabIndex = 9
-		Me.ttTooltop.SetToolTip(Me.pSP_Monitoring, "Monitors specific file locations for changes.")
+		Me.ttToolTip.SetToolTip(Me.pSP_Monitoring, "Monitors specific file locations for changes.")
 		'
 		'llMonitoring
 		'
@@ -1259,7 +1259,7 @@ Partial Class FrmMain
 		Me.llMonitoring.TabStop = True
 		Me.llMonitoring.Text = "Monitoring:"
 		Me.llMonitoring.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-		Me.ttTooltop.SetToolTip(Me.llMonitoring, "Monitors specific file locations for changes.")
+		Me.ttToolTip.SetToolTip(Me.llMonitoring, "Monitors specific file locations for changes.")
 		'
 		'picS_Logs
 		'
@@ -1271,7 +1271,7 @@ Partial Class FrmMain
 		Me.picS_Logs.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
 		Me.picS_Logs.TabIndex = 8
 		Me.picS_Logs.TabStop = False
-		Me.ttTooltop.SetToolTip(Me.picS_Logs, "Shows a complete set of events that has happened in fsLock.")
+		Me.ttToolTip.SetToolTip(Me.picS_Logs, "Shows a complete set of events that has happened in fsLock.")
 		'
 		'picS_ProgramSecurity
 		'
@@ -1283,7 +1283,7 @@ Partial Class FrmMain
 		Me.picS_ProgramSecurity.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
 		Me.picS_ProgramSecurity.TabIndex = 7
 		Me.picS_ProgramSecurity.TabStop = False
-		Me.ttTooltop.SetToolTip(Me.picS_ProgramSecurity, "Blocks listed programs from tampering with files.")
+		Me.ttToolTip.SetToolTip(Me.picS_ProgramSecurity, "Blocks listed programs from tampering with files.")
 		'
 		'picS_DeleteFiles
 		'
@@ -1295,7 +1295,7 @@ Partial Class FrmMain
 		Me.picS_DeleteFiles.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
 		Me.picS_DeleteFiles.TabIndex = 6
 		Me.picS_DeleteFiles.TabStop = False
-		Me.ttTooltop.SetToolTip(Me.picS_DeleteFiles, "Securely wipes files clean from your hard-drive.")
+		Me.ttToolTip.SetToolTip(Me.picS_DeleteFiles, "Securely wipes files clean from your hard-drive.")
 		'
 		'picS_SecureFiles
 		'
@@ -1307,7 +1307,7 @@ Partial Class FrmMain
 		Me.picS_SecureFiles.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
 		Me.picS_SecureFiles.TabIndex = 5
 		Me.picS_SecureFiles.TabStop = False
-		Me.ttTooltop.SetToolTip(Me.picS_SecureFiles, "Locks and encrypts files added (prevents changes, deletion, etc).")
+		Me.ttToolTip.SetToolTip(Me.picS_SecureFiles, "Locks and encrypts files added (prevents changes, deletion, etc).")
 		'
 		'pSP_ProgramSecurity
 		'
@@ -1317,7 +1317,7 @@ Partial Class FrmMain
 		Me.pSP_ProgramSecurity.Name = "pSP_ProgramSecurity"
 		Me.pSP_ProgramSecurity.Size = New System.Drawing.Size(152, 32)
 		Me.pSP_ProgramSecurity.TabIndex = 3
-		Me.ttTooltop.SetToolTip(Me.pSP_ProgramSecurity, "Blocks listed programs from tampering with files.")
+		Me.ttToolTip.SetToolTip(Me.pSP_ProgramSecurity, "Blocks listed programs from tampering with files.")
 		'
 		'llProgramSecurity
 		'
@@ -1328,7 +1328,7 @@ Partial Class FrmMain
 		Me.llProgramSecurity.TabStop = True
 		Me.llProgramSecurity.Text = "Program Security:"
 		Me.llProgramSecurity.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-		Me.ttTooltop.SetToolTip(Me.llProgramSecurity, "Blocks listed programs from tampering with files.")
+		Me.ttToolTip.SetToolTip(Me.llProgramSecurity, "Blocks listed programs from tampering with files.")
 		'
 		'pSP_Logs
 		'
@@ -1338,7 +1338,7 @@ Partial Class FrmMain
 		Me.pSP_Logs.Name = "pSP_Logs"
 		Me.pSP_Logs.Size = New System.Drawing.Size(152, 32)
 		Me.pSP_Logs.TabIndex = 2
-		Me.ttTooltop.SetToolTip(Me.pSP_Logs, "Shows a complete set of events that has happened in fsLock.")
+		Me.ttToolTip.SetToolTip(Me.pSP_Logs, "Shows a complete set of events that has happened in fsLock.")
 		'
 		'llLogs
 		'
@@ -1349,7 +1349,7 @@ Partial Class FrmMain
 		Me.llLogs.TabStop = True
 		Me.llLogs.Text = "Logs:"
 		Me.llLogs.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-		Me.ttTooltop.SetToolTip(Me.llLogs, "Shows a complete set of events that has happened in fsLock.")
+		Me.ttToolTip.SetToolTip(Me.llLogs, "Shows a complete set of events that has happened in fsLock.")
 		'
 		'pSP_DeleteFiles
 		'
@@ -1359,7 +1359,7 @@ Partial Class FrmMain
 		Me.pSP_DeleteFiles.Name = "pSP_DeleteFiles"
 		Me.pSP_DeleteFiles.Size = New System.Drawing.Size(152, 32)
 		Me.pSP_DeleteFiles.TabIndex = 1
-		Me.ttTooltop.SetToolTip(Me.pSP_DeleteFiles, "Securely wipes files clean from your hard-drive.")
+		Me.ttToolTip.SetToolTip(Me.pSP_DeleteFiles, "Securely wipes files clean from your hard-drive.")
 		'
 		'llDeleteFiles
 		'
@@ -1370,7 +1370,7 @@ Partial Class FrmMain
 		Me.llDeleteFiles.TabStop = True
 		Me.llDeleteFiles.Text = "Delete Files:"
 		Me.llDeleteFiles.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-		Me.ttTooltop.SetToolTip(Me.llDeleteFiles, "Securely wipes files clean from your hard-drive.")
+		Me.ttToolTip.SetToolTip(Me.llDeleteFiles, "Securely wipes files clean from your hard-drive.")
 		'
 		'pSP_SecureFiles
 		'
@@ -1380,7 +1380,7 @@ Partial Class FrmMain
 		Me.pSP_SecureFiles.Name = "pSP_SecureFiles"
 		Me.pSP_SecureFiles.Size = New System.Drawing.Size(152, 32)
 		Me.pSP_SecureFiles.TabIndex = 0
-		Me.ttTooltop.SetToolTip(Me.pSP_SecureFiles, "Locks and encrypts files added (prevents changes, deletion, etc).")
+		Me.ttToolTip.SetToolTip(Me.pSP_SecureFiles, "Locks and encrypts files added (prevents changes, deletion, etc).")
 		'
 		'llSecureFiles
 		'
@@ -1391,7 +1391,7 @@ Partial Class FrmMain
 		Me.llSecureFiles.TabStop = True
 		Me.llSecureFiles.Text = "Secure Files:"
 		Me.llSecureFiles.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-		Me.ttTooltop.SetToolTip(Me.llSecureFiles, "Locks and encrypts files added (prevents changes, deletion, etc).")
+		Me.ttToolTip.SetToolTip(Me.llSecureFiles, "Locks and encrypts files added (prevents changes, deletion, etc).")
 		'
 		'tmrMenuText
 		'

@@ -581,8 +581,8 @@ NEXT_FILE:
                                     ' encrypts the output of the previous pass: a setting of "3"
                                     ' gives three passes. With "0" or less the loop never runs,
                                     ' yet the file is still deleted at the next step.
-                                    Dim nRecordLoops As Integer = oXML.Read("Defaults", "NumberofTimesToEncrypt", "1")
-                                    For nCount2 = 1 To nRecordLoops
+                                    Dim nEncryptTimes As Integer = oXML.Read("Defaults", "NumberofTimesToEncrypt", "1")
+                                    For nCount2 = 1 To nEncryptTimes
                                         oXEncrypt = New clsEncryption
                                         Call oXEncrypt.File(strFilename, clsEncryption.oFileStatus.EncryptFile, False, True)
                                     Next

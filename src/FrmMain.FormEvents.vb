@@ -372,9 +372,9 @@ Partial Public Class FrmMain
 
 
         'Other
-        Dim frmSet As New FrmSplash
-        picMain.Image = frmSet.picSplash.Image
-        frmSet.Dispose()
+        Dim frmTmp As New FrmSplash
+        picMain.Image = frmTmp.picSplash.Image
+        frmTmp.Dispose()
 
         lstvSecureFiles.Dock = DockStyle.Fill
         lstvDeleteFiles.Dock = DockStyle.Fill

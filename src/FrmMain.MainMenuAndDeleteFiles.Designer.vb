@@ -2,7 +2,7 @@ Partial Class FrmMain
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents tmrTimer As System.Windows.Forms.Timer
-    Friend WithEvents ttTooltop As System.Windows.Forms.ToolTip
+    Friend WithEvents ttToolTip As System.Windows.Forms.ToolTip
     Friend WithEvents mnuLine10 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuLockLists As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripSeparator

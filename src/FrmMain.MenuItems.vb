@@ -149,15 +149,15 @@ Partial Public Class FrmMain
 				'PURPOSE:  LOADS LISTS, ETC.
 
 				'OPEN THE FILE TO THE SCREEN, AND PROCESS
-                Dim COMMAND_TYPE_FILE_OPEN As New clsXML_ListView
+                Dim oLIST_SECURE_FILES As New clsXML_ListView
                 ' The dropped path becomes strOpenedFilename. Later drops refuse to add that path,
                 ' along with oXML.Filename.
-                With COMMAND_TYPE_FILE_OPEN
+                With oLIST_SECURE_FILES
                     .Filename = strFiles(0)
                     .List = lstvSecureFiles
                     .Read(0, True)
                 End With
-                COMMAND_TYPE_FILE_OPEN = Nothing
+                oLIST_SECURE_FILES = Nothing
 
 				'KEEP RECORD OF OPENED FILE
 				strOpenedFilename = strFiles(0)

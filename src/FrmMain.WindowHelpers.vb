@@ -502,7 +502,7 @@ Partial Public Class FrmMain
         '====================================================================
         '***Comments: Opens a file that contains a list of items.
         '====================================================================
-        Dim i As DialogResult
+        Dim ReturnValue As DialogResult
         Dim strFilename As String = ""
         Dim fsDlgOpen As New OpenFileDialog
 
@@ -518,10 +518,10 @@ Partial Public Class FrmMain
                 .Multiselect = False
 
                 '----<initial dialog's return value>----
-                i = .ShowDialog
+                ReturnValue = .ShowDialog
 
                 ' Cancel exits without changing the list.
-                If i = DialogResult.Cancel Then Exit Sub
+                If ReturnValue = DialogResult.Cancel Then Exit Sub
                 If .FileName <> "" Then strFilename = .FileName
 
                 ' The list that is already open is not merged into itself.

@@ -70,8 +70,8 @@ Partial Class FrmOptions
         Me.CtlLabelLine1 = New ctlLabelLine
         Me.chkShowSplashScreen = New System.Windows.Forms.CheckBox
         Me.pSEC_Recent = New System.Windows.Forms.Panel
-        Me.txtRecentLists = New System.Windows.Forms.NumericUpDown
-        Me.txtRecentFiles = New System.Windows.Forms.NumericUpDown
+        Me.nudRecentLists = New System.Windows.Forms.NumericUpDown
+        Me.nudRecentFiles = New System.Windows.Forms.NumericUpDown
         Me.Label12 = New System.Windows.Forms.Label
         Me.Label11 = New System.Windows.Forms.Label
         Me.CtlLabelLine12 = New ctlLabelLine
@@ -128,8 +128,8 @@ Partial Class FrmOptions
         Me.pSEC_StartUp.SuspendLayout()
         Me.pLaunching.SuspendLayout()
         Me.pSEC_Recent.SuspendLayout()
-        CType(Me.txtRecentLists, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.txtRecentFiles, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.nudRecentLists, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.nudRecentFiles, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.pSEC_Defaults.SuspendLayout()
         CType(Me.nudEncryptFiles, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.nudWipeFiles, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -639,8 +639,8 @@ Partial Class FrmOptions
         '
         'pSEC_Recent
         '
-        Me.pSEC_Recent.Controls.Add(Me.txtRecentLists)
-        Me.pSEC_Recent.Controls.Add(Me.txtRecentFiles)
+        Me.pSEC_Recent.Controls.Add(Me.nudRecentLists)
+        Me.pSEC_Recent.Controls.Add(Me.nudRecentFiles)
         Me.pSEC_Recent.Controls.Add(Me.Label12)
         Me.pSEC_Recent.Controls.Add(Me.Label11)
         Me.pSEC_Recent.Controls.Add(Me.CtlLabelLine12)
@@ -654,19 +654,19 @@ Partial Class FrmOptions
         Me.pSEC_Recent.Size = New System.Drawing.Size(464, 256)
         Me.pSEC_Recent.TabIndex = 4
         '
-        'txtRecentLists
+        'nudRecentLists
         '
-        Me.txtRecentLists.Location = New System.Drawing.Point(208, 152)
-        Me.txtRecentLists.Name = "txtRecentLists"
-        Me.txtRecentLists.Size = New System.Drawing.Size(120, 21)
-        Me.txtRecentLists.TabIndex = 26
+        Me.nudRecentLists.Location = New System.Drawing.Point(208, 152)
+        Me.nudRecentLists.Name = "nudRecentLists"
+        Me.nudRecentLists.Size = New System.Drawing.Size(120, 21)
+        Me.nudRecentLists.TabIndex = 26
         '
-        'txtRecentFiles
+        'nudRecentFiles
         '
-        Me.txtRecentFiles.Location = New System.Drawing.Point(208, 128)
-        Me.txtRecentFiles.Name = "txtRecentFiles"
-        Me.txtRecentFiles.Size = New System.Drawing.Size(120, 21)
-        Me.txtRecentFiles.TabIndex = 25
+        Me.nudRecentFiles.Location = New System.Drawing.Point(208, 128)
+        Me.nudRecentFiles.Name = "nudRecentFiles"
+        Me.nudRecentFiles.Size = New System.Drawing.Size(120, 21)
+        Me.nudRecentFiles.TabIndex = 25
         '
         'Label12
         '
@@ -1136,8 +1136,8 @@ Partial Class FrmOptions
         Me.pLaunching.PerformLayout()
         Me.pSEC_Recent.ResumeLayout(False)
         Me.pSEC_Recent.PerformLayout()
-        CType(Me.txtRecentLists, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.txtRecentFiles, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.nudRecentLists, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.nudRecentFiles, System.ComponentModel.ISupportInitialize).EndInit()
         Me.pSEC_Defaults.ResumeLayout(False)
         Me.pSEC_Defaults.PerformLayout()
         CType(Me.nudEncryptFiles, System.ComponentModel.ISupportInitialize).EndInit()
@@ -1220,8 +1220,8 @@ Partial Class FrmOptions
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents chkLockEmptyFiles As System.Windows.Forms.CheckBox
     Friend WithEvents chkRemoveFilesConfirmation As System.Windows.Forms.CheckBox
-    Friend WithEvents txtRecentLists As System.Windows.Forms.NumericUpDown
-    Friend WithEvents txtRecentFiles As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudRecentLists As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudRecentFiles As System.Windows.Forms.NumericUpDown
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents CtlLabelLine12 As ctlLabelLine

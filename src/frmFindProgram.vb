@@ -40,36 +40,36 @@ Public Class FrmFindProgram
         lstProcesses.Items.Clear()
 
         ' declare variables
-        Dim disk As System.Diagnostics.Process
+        Dim oProcess As System.Diagnostics.Process
         Dim myModule As ProcessModule
         Dim strFilename, strProcessName As String
 
         ' for every process running, add it
         Dim myProcesses() As Process = Process.GetProcesses
         ' DoEvents runs once per process to keep the window painting during a long enumeration.
-        For Each disk In myProcesses
+        For Each oProcess In myProcesses
             ' Allow the screen to refresh.
             System.Windows.Forms.Application.DoEvents()
 
             ' GetProcesses returns processes you may not have access to,
-            ' and these throw an exception when you try to call disk.MainModule.FileName  and  disk.ModuleName
-            ' disk.MainModule.FileName lists full path to module file.
-            ' disk.ModuleName lists the module file name
+            ' and these throw an exception when you try to call oProcess.MainModule.FileName  and  oProcess.ModuleName
+            ' oProcess.MainModule.FileName lists full path to module file.
+            ' oProcess.ModuleName lists the module file name
 
             ' handle exceptions
             Try
                 ' ModuleName keeps the extension, such as "notepad.exe", while ProcessName in the
                 ' catch drops it, such as "notepad". One list can hold both forms.
-                myModule = disk.MainModule
+                myModule = oProcess.MainModule
                 strFilename = myModule.FileName
                 strProcessName = myModule.ModuleName
                 lstProcesses.Items.Add(strProcessName)
             Catch ex As Exception
                 ' If there is an exception, the process name may be different to the filename
                 ' take the process name in this case
-                lstProcesses.Items.Add(disk.ProcessName)
+                lstProcesses.Items.Add(oProcess.ProcessName)
             End Try
-            disk.Dispose()
+            oProcess.Dispose()
         Next
     End Sub
 #End Region

@@ -56,7 +56,7 @@ Public Class FrmChangePassword
     ''' Checks run in order and stop at the first failure, so the old password is verified before
     ''' the new ones' length or match.
     ''' </summary>
-    Private Sub bSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bFinish.Click
+    Private Sub bFinish_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bFinish.Click
         Dim msg As String
 
         ' Check if correct information has been inputted...

@@ -190,17 +190,17 @@ Module modMain
                 ' disposed.
                 AddHandler wndMain.Disposed, Sub() Application.ExitThread()
                 Application.Run()
-                Destory()
+                Destroy()
                 Exit Sub
             End If
 
-            ' Blocks until the main window closes. Destory runs after that.
+            ' Blocks until the main window closes. Destroy runs after that.
             Application.Run(wndMain)
         Else
             Application.Run(wndMain)
         End If
 
-        Destory()
+        Destroy()
 
     End Sub
 
@@ -208,7 +208,7 @@ Module modMain
     ''' Releases the shared objects once the message loop ends. The tray icon is disposed only when
     ''' tray support is on, matching the setup in Main.
     ''' </summary>
-    Private Sub Destory()
+    Private Sub Destroy()
 
 
         If oXML.Read("Settings", "UseSystemTraySupport", "1") Then
@@ -411,9 +411,9 @@ Module modMain
 
             ' tooltips support
             If oXML.Read("Settings", "ShowToolTips", "1") Then
-                .ttTooltop.Active = True
+                .ttToolTip.Active = True
             Else
-                .ttTooltop.Active = False
+                .ttToolTip.Active = False
             End If
 
             ' Runs after the visibility and position changes above, so the layout takes them into
@@ -427,9 +427,9 @@ Module modMain
     ''' skipped.
     ''' </summary>
     Public Sub Open()
-        Dim o1 As clsXML_ListView
-        Dim o2 As clsXML_ListView
-        Dim o3 As clsXML_ListView
+        Dim oLIST_SECURE_FILES As clsXML_ListView
+        Dim oLIST_PROGRAMS As clsXML_ListView
+        Dim oLIST_DIRECTORIES As clsXML_ListView
         Dim strList As String
 
         ' open last used
@@ -440,11 +440,11 @@ Module modMain
         Try
             If strList <> "" Then
                 If File.Exists(strList) Then
-                    o1 = New clsXML_ListView
-                    o1.Filename = strList
-                    o1.List = wndMain.lstvSecureFiles
-                    o1.Read(0, True)
-                    o1 = Nothing
+                    oLIST_SECURE_FILES = New clsXML_ListView
+                    oLIST_SECURE_FILES.Filename = strList
+                    oLIST_SECURE_FILES.List = wndMain.lstvSecureFiles
+                    oLIST_SECURE_FILES.Read(0, True)
+                    oLIST_SECURE_FILES = Nothing
                     ' This is set only after the list has been read.
                     wndMain.strOpenedFilename = strList
                     wndMain.logs_Write(strList & " list opened on startup.", True)
@@ -453,20 +453,20 @@ Module modMain
 
             ' open programs list
             If File.Exists(My.Application.Info.DirectoryPath & "\programs.fsp") Then
-                o2 = New clsXML_ListView
-                o2.Filename = My.Application.Info.DirectoryPath & "\programs.fsp"
-                o2.List = wndMain.lstvPrograms
-                o2.Read(2, True)
-                o2 = Nothing
+                oLIST_PROGRAMS = New clsXML_ListView
+                oLIST_PROGRAMS.Filename = My.Application.Info.DirectoryPath & "\programs.fsp"
+                oLIST_PROGRAMS.List = wndMain.lstvPrograms
+                oLIST_PROGRAMS.Read(2, True)
+                oLIST_PROGRAMS = Nothing
             End If
 
             ' open directories list
             If File.Exists(My.Application.Info.DirectoryPath & "\directories.fsd") Then
-                o3 = New clsXML_ListView
-                o3.Filename = My.Application.Info.DirectoryPath & "\directories.fsd"
-                o3.List = wndMain.lstvDirectories
-                o3.Read(1, True)
-                o3 = Nothing
+                oLIST_DIRECTORIES = New clsXML_ListView
+                oLIST_DIRECTORIES.Filename = My.Application.Info.DirectoryPath & "\directories.fsd"
+                oLIST_DIRECTORIES.List = wndMain.lstvDirectories
+                oLIST_DIRECTORIES.Read(1, True)
+                oLIST_DIRECTORIES = Nothing
             End If
         Catch ex As Exception
             wndMain.wndMessage("An error occured while while trying to open the lists." & vbNewLine & vbNewLine & ex.Message & vbNewLine, "Open Lists Error")

@@ -7,9 +7,9 @@ Module modRegistry
     ''' login. CreateSubKey also opens the key when it already exists.
     ''' </summary>
     Public Sub reg_AddStartup(ByVal strApplicationTitle As String, ByVal strFilename As String)
-        dim rkeyHKLM as RegistryKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run")
+        Dim rkeyHKCU As RegistryKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run")
 
-        With rkeyHKLM
+        With rkeyHKCU
             .OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
             .SetValue(strApplicationTitle, strFilename)
             .Close()
@@ -17,9 +17,9 @@ Module modRegistry
     End Sub
 
     Public Sub reg_DeleteStartup(ByVal strApplicationTitle As String)
-        dim rkeyHKLM as RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+        Dim rkeyHKCU As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
 
-        With rkeyHKLM
+        With rkeyHKCU
             ' Passing False means a missing value is ignored rather than raising an error.
             .DeleteValue(strApplicationTitle, False)
             .Close()
@@ -28,9 +28,9 @@ Module modRegistry
 
     Public Function reg_Exists(ByVal strApplicationTitle As String) As Boolean
         Dim strText As String
-        dim rkeyHKLM as RegistryKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run")
+        Dim rkeyHKCU As RegistryKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run")
 
-        With rkeyHKLM
+        With rkeyHKCU
             .OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
             strText = .GetValue(strApplicationTitle)
             .Close()
