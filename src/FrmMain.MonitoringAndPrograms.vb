@@ -43,7 +43,6 @@ Partial Public Class FrmMain
                 If bShowErrors = True Then
                     strErrMsg = "None of the listed directories were able to be monitored." & vbNewLine & vbNewLine
                     strErrMsg &= "This function will not continue." & vbNewLine
-                    strErrMsg &= ""
                     Me.wndMessage(strErrMsg, "Start Engine Error")
                     Me.MONITORING_ENGINE_Stop()
                 End If
@@ -68,7 +67,6 @@ Partial Public Class FrmMain
             If bShowErrors = True Then
                 strErrMsg = "An error occured while while trying to start the engine." & vbNewLine & vbNewLine
                 strErrMsg &= "This function will not continue." & vbNewLine
-                strErrMsg &= ""
                 Me.wndMessage(strErrMsg, "Start Engine Error")
             End If
 
@@ -101,7 +99,6 @@ Partial Public Class FrmMain
             If bShowErrors = True Then
                 strErrMsg = "An error occured while while trying to stop the engine." & vbNewLine & vbNewLine
                 strErrMsg &= "This function will not continue." & vbNewLine
-                strErrMsg &= ""
                 Me.wndMessage(strErrMsg, "Stop Engine Error")
             End If
 
@@ -120,9 +117,9 @@ Partial Public Class FrmMain
                 strMsg = "The directories you dragged and dropped have been added, but the engine is not currently running." & vbNewLine & vbNewLine
                 strMsg &= "Would you like to start the 'Monitoring' engine now?"
 
-                Dim frmR = New FrmMessageBox
-                frmR.Message("Settings", "ShowMonitoringEngineStartOnDropConfirmation", strMsg, "Start Monitoring Engine Confirmation", "Always show this message...", True, CBool(oXML.Read("Settings", "ShowMonitoringEngineStartOnDropConfirmation", "1")), FrmMessageBox.ButtonTypes.YesNo)
-                dResult = frmR.ShowDialog
+                Dim frmMsg = New FrmMessageBox
+                frmMsg.Message("Settings", "ShowMonitoringEngineStartOnDropConfirmation", strMsg, "Start Monitoring Engine Confirmation", "Always show this message...", True, CBool(oXML.Read("Settings", "ShowMonitoringEngineStartOnDropConfirmation", "1")), FrmMessageBox.ButtonTypes.YesNo)
+                dResult = frmMsg.ShowDialog
 
                 ' Any answer other than Yes leaves the engine stopped.
                 If dResult = System.Windows.Forms.DialogResult.Yes Then
@@ -190,7 +187,7 @@ Partial Public Class FrmMain
                     Me.logs_Write(strDirectory & " monitoring was successfully started.", True)
 
                     ' The flag is set each time the status text is written here and cleared after
-                    ' the loop at 189.
+                    ' the loop.
                     bMenuMessageShown = True
                     Me.ssStatus.Text = strDirectory & " monitoring was successfully started."
                 Else
@@ -237,7 +234,7 @@ Partial Public Class FrmMain
         ' Duplicates are refused and return False. A new row takes its status from
         ' Defaults/Monitoring, which falls back to "Enabled".
         If Not modControls.ListView_FindItem(Me.lstvDirectories, strDirectory, 0, False, False, False) Then
-            Dim strStatus As String = CStr(oXML.Read("Defaults", "Monitoring", "Enabled"))
+            Dim strStatus As String = oXML.Read("Defaults", "Monitoring", "Enabled")
             Dim Item As ListViewItem = Me.lstvDirectories.Items.Add(strDirectory, 1)
             Item.SubItems.Add(strStatus)
 
@@ -270,9 +267,9 @@ Partial Public Class FrmMain
                 strErrMsg = "Once you start the 'Program Security' engine, all listed programs will be close automatically, so ensure the program names you've entered are correct." & vbNewLine & vbNewLine
                 strErrMsg &= "Are you sure you want to start the 'Program Security' engine?"
 
-                Dim frmR = New FrmMessageBox
-                frmR.Message("Settings", "ShowProgramSecurityStartConfirmation", strErrMsg, "Start Program Security Confirmation", "Always show this message...", True, CBool(oXML.Read("Settings", "ShowProgramSecurityStartConfirmation", "1")), FrmMessageBox.ButtonTypes.YesNo)
-                dResult = frmR.ShowDialog
+                Dim frmMsg = New FrmMessageBox
+                frmMsg.Message("Settings", "ShowProgramSecurityStartConfirmation", strErrMsg, "Start Program Security Confirmation", "Always show this message...", True, CBool(oXML.Read("Settings", "ShowProgramSecurityStartConfirmation", "1")), FrmMessageBox.ButtonTypes.YesNo)
+                dResult = frmMsg.ShowDialog
             Else
                 dResult = System.Windows.Forms.DialogResult.Yes
             End If
@@ -302,7 +299,6 @@ Partial Public Class FrmMain
                     If bShowErrors = True Then
                         strErrMsg = "None of the listed programs were able to be blocked." & vbNewLine & vbNewLine
                         strErrMsg &= "This function will not continue." & vbNewLine
-                        strErrMsg &= ""
                         Me.wndMessage(strErrMsg, "Start Engine Error")
                         Me.PROGRAMS_ENGINE_Stop()
                     End If
@@ -326,7 +322,6 @@ Partial Public Class FrmMain
             If bShowErrors = True Then
                 strErrMsg = "An error occured while while trying to start the engine." & vbNewLine & vbNewLine
                 strErrMsg &= "This function will not continue." & vbNewLine
-                strErrMsg &= ""
                 Me.wndMessage(strErrMsg, "Start Engine Error")
             End If
 
@@ -358,7 +353,6 @@ Partial Public Class FrmMain
             If bShowErrors = True Then
                 strErrMsg = "An error occured while while trying to stop the engine." & vbNewLine & vbNewLine
                 strErrMsg &= "This function will not continue." & vbNewLine
-                strErrMsg &= ""
                 Me.wndMessage(strErrMsg, "Stop Engine Error")
             End If
 
@@ -377,9 +371,9 @@ Partial Public Class FrmMain
                 strMsg = "The directories you dragged and dropped have been added, but the engine is not currently running." & vbNewLine & vbNewLine
                 strMsg &= "Would you like to start the 'ProgramSecurity' engine now?"
 
-                Dim frmR = New FrmMessageBox
-                frmR.Message("Settings", "ShowProgramSecurityEngineStartOnDropConfirmation", strMsg, "Start Program Security Engine Confirmation", "Always show this message...", True, CBool(oXML.Read("Settings", "ShowProgramSecurityEngineStartOnDropConfirmation", "1")), FrmMessageBox.ButtonTypes.YesNo)
-                dResult = frmR.ShowDialog
+                Dim frmMsg = New FrmMessageBox
+                frmMsg.Message("Settings", "ShowProgramSecurityEngineStartOnDropConfirmation", strMsg, "Start Program Security Engine Confirmation", "Always show this message...", True, CBool(oXML.Read("Settings", "ShowProgramSecurityEngineStartOnDropConfirmation", "1")), FrmMessageBox.ButtonTypes.YesNo)
+                dResult = frmMsg.ShowDialog
 
                 If dResult = System.Windows.Forms.DialogResult.Yes Then
                     ' Same order as in the monitoring routine: Normal first, then Minimize, then
@@ -418,7 +412,7 @@ Partial Public Class FrmMain
         Dim oProg As clsKillProcess
         Dim strProgram As String
         Dim strExtension As String
-        Dim strFull As String
+        Dim strName As String
 
         Me.ssProgress.Visible = True
         Me.ssProgress.Maximum = Me.lstvPrograms.Items.Count
@@ -426,7 +420,7 @@ Partial Public Class FrmMain
         For i = 0 To Me.lstvPrograms.Items.Count - 1
             Me.ssProgress.Value = (i + 1)
 
-            strFull = Me.lstvPrograms.Items(i).Text
+            strName = Me.lstvPrograms.Items(i).Text
             strExtension = Me.lstvPrograms.Items(i).SubItems(1).Text
 
             oProg = New clsKillProcess
@@ -434,9 +428,9 @@ Partial Public Class FrmMain
             ' Name and extension are lower-cased and joined, so "Notepad" and "EXE" give
             ' "notepad.exe". With an empty extension the name is used alone.
             If strExtension <> "" Then
-                strProgram = strFull.ToLower & "." & strExtension.ToLower
+                strProgram = strName.ToLower & "." & strExtension.ToLower
             Else
-                strProgram = strFull.ToLower
+                strProgram = strName.ToLower
             End If
 
             ' Column 2 holds the status, and only the exact text "Enabled" turns blocking on.
@@ -466,7 +460,7 @@ Partial Public Class FrmMain
     Public Sub wndRemoveAllFromKillList()
         For i = 0 To Me.oKillProcessesList.Count - 1
             ' Abort is called before the name is read for the log, and the object stays in the
-            ' list until the Clear at 433.
+            ' list until the Clear after the loop.
             DirectCast(Me.oKillProcessesList.Item(i), clsKillProcess).Abort()
 
             Me.logs_Write(DirectCast(Me.oKillProcessesList.Item(i), clsKillProcess).ProcessName & " blocking was successfully stopped.", True)
@@ -548,7 +542,6 @@ Partial Public Class FrmMain
     End Sub
 
     Public Function wndSaveAs(Optional bDefaultListSaving As Boolean = False) As Boolean
-        Dim R As Integer
         Dim saveDialog As New SaveFileDialog
         Dim strFile As String = ""
         Dim strMsg As String
@@ -585,9 +578,8 @@ Partial Public Class FrmMain
                 .OverwritePrompt = True
             End With
 
-            R = saveDialog.ShowDialog
-            ' 2 is DialogResult.Cancel. Any other result carries on to write the file.
-            If R <> 2 Then
+            ' Any result other than Cancel carries on to write the file.
+            If saveDialog.ShowDialog <> DialogResult.Cancel Then
                 ' strFile stays empty unless the dialog returns a name.
                 If saveDialog.FileName <> "" Then strFile = saveDialog.FileName
                 If Me.mnuSectionSecureFiles.Checked = True Then
@@ -630,7 +622,6 @@ Partial Public Class FrmMain
         Catch ex As Exception
             strMsg = "An error occured while while trying to save." & vbNewLine & vbNewLine
             strMsg &= "This function will not continue." & vbNewLine
-            strMsg &= ""
             Me.wndMessage(strMsg, "Save Error")
 
             Me.logs_Write("The following error occured:  " & ex.Message, True)
@@ -646,9 +637,9 @@ Partial Public Class FrmMain
             Dim strMsg As String = "You are about to copy the selected files to the 'Delete Files' list under the status '" & strStatus & "'." & vbNewLine & vbNewLine
             strMsg &= "Would you like to remove these files after copying?"
 
-            Dim frmR = New FrmMessageBox
-            frmR.Message("Settings", "ShowRemoveFilesConfirmation", strMsg, "Remove Files After Copying Confirmation", "Always show this message...", True, CBool(oXML.Read("Settings", "ShowRemoveFilesConfirmation", "1")), FrmMessageBox.ButtonTypes.YesNo)
-            dResult = frmR.ShowDialog
+            Dim frmMsg = New FrmMessageBox
+            frmMsg.Message("Settings", "ShowRemoveFilesConfirmation", strMsg, "Remove Files After Copying Confirmation", "Always show this message...", True, CBool(oXML.Read("Settings", "ShowRemoveFilesConfirmation", "1")), FrmMessageBox.ButtonTypes.YesNo)
+            dResult = frmMsg.ShowDialog
         Else
             dResult = System.Windows.Forms.DialogResult.Yes
         End If
@@ -671,21 +662,21 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Public Sub wndShowFileInfoPanel(ByVal ListViewName As ListView)
-        Dim lngPanelHeight As Integer = 0
+    Public Sub wndShowFileInfoPanel(ByVal lstvList As ListView)
+        Dim intPanelHeight As Integer = 0
 
-        If ListView_isSelected(ListViewName) = True Then
+        If ListView_isSelected(lstvList) = True Then
             ' With more than one file selected, only the total size is shown and the date labels
             ' are cleared.
-            If ListViewName.SelectedItems.Count > 1 Then
+            If lstvList.SelectedItems.Count > 1 Then
                 Dim lngSize As Long = 0
                 Dim strSize As String
                 Dim strFile As String
                 ' Sizes are summed over every selected row, read from disk through the path in
                 ' column 2.
-                For i = 0 To ListViewName.Items.Count - 1
-                    If ListViewName.Items(i).Selected = True Then
-                        strFile = ListViewName.Items(i).SubItems(2).Text
+                For i = 0 To lstvList.Items.Count - 1
+                    If lstvList.Items(i).Selected = True Then
+                        strFile = lstvList.Items(i).SubItems(2).Text
                         lngSize += FileLen(strFile)
                     End If
                 Next i
@@ -693,10 +684,10 @@ Partial Public Class FrmMain
                 strSize = File_CorrectSize_VAL(lngSize, True)
                 ' The panel is sized to fit only the description and size labels plus an 8-pixel
                 ' gap.
-                lngPanelHeight = Me.lblDescription.Height + 8 + Me.lblSize.Height
+                intPanelHeight = Me.lblDescription.Height + 8 + Me.lblSize.Height
                 ' The panel is resized and wndResize called only when the height actually changes.
-                If Me.pFileInfo.Height <> lngPanelHeight Then
-                    Me.pFileInfo.Height = lngPanelHeight
+                If Me.pFileInfo.Height <> intPanelHeight Then
+                    Me.pFileInfo.Height = intPanelHeight
                     Me.wndResize()
                 End If
 
@@ -707,14 +698,14 @@ Partial Public Class FrmMain
 
             Else
                 ' A single selection adds room for the three date labels.
-                lngPanelHeight = Me.lblDescription.Height + 8 + Me.lblSize.Height + Me.lblCreated.Height + Me.lblAccessed.Height + Me.lblModified.Height
-                If Me.pFileInfo.Height <> lngPanelHeight Then
-                    Me.pFileInfo.Height = lngPanelHeight
+                intPanelHeight = Me.lblDescription.Height + 8 + Me.lblSize.Height + Me.lblCreated.Height + Me.lblAccessed.Height + Me.lblModified.Height
+                If Me.pFileInfo.Height <> intPanelHeight Then
+                    Me.pFileInfo.Height = intPanelHeight
                     Me.wndResize()
                 End If
 
                 ' SelectedItems(0) is the first selected row, and its path comes from column 2.
-                wndShowFileInfo(ListViewName.Items(ListViewName.SelectedItems(0).Index).SubItems(2).Text)
+                wndShowFileInfo(lstvList.Items(lstvList.SelectedItems(0).Index).SubItems(2).Text)
             End If
         End If
     End Sub

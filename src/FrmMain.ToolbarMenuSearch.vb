@@ -17,9 +17,9 @@ Partial Public Class FrmMain
 
             If mnuSectionSecureFiles.Checked = True Then
 
-                ' Matches are counted in column 0 (path or folder) and column 2 (file name). The
-                ' path column wins, and bFound stops the file name search from moving the
-                ' selection a second time.
+                ' Matches are counted in column 0 (the name) and column 2 (the full path). The
+                ' name column wins, and bFound stops the path search from moving the selection a
+                ' second time.
                 Dim iSearchCount_Output As Integer = ListView_HowManyEntries(lstvSecureFiles, cbSearch.Text, 0, True, False)
                 Dim iSearchCount_Filename As Integer = ListView_HowManyEntries(lstvSecureFiles, cbSearch.Text, 2, True, False)
 
@@ -51,8 +51,7 @@ Partial Public Class FrmMain
 
             ElseIf mnuSectionDeleteFiles.Checked = True Then
 
-                ' Same order as Secure Files: the path column is tried before the file name
-                ' column.
+                ' Same order as Secure Files: the name column is tried before the path column.
                 Dim iSearchCount_Output As Integer = ListView_HowManyEntries(lstvDeleteFiles, cbSearch.Text, 0, True, False)
                 Dim iSearchCount_Filename As Integer = ListView_HowManyEntries(lstvDeleteFiles, cbSearch.Text, 2, True, False)
 
@@ -167,7 +166,7 @@ Partial Public Class FrmMain
             End If
 
         Catch ex As Exception
-            Logs_Write("The following error occured:  " & ex.Message, True)
+            logs_Write("The following error occured:  " & ex.Message, True)
         End Try
 
     End Sub
@@ -850,7 +849,7 @@ Partial Public Class FrmMain
 
             wndMessage(strMsg, "Add Directories Error")
 
-            Logs_Write("The following error occured:  " & ex.Message, True)
+            logs_Write("The following error occured:  " & ex.Message, True)
         End Try
 
     End Sub
@@ -883,7 +882,7 @@ Partial Public Class FrmMain
 
             wndMessage(strMsg, "Add Directories Error")
 
-            Logs_Write("The following error occured:  " & ex.Message, True)
+            logs_Write("The following error occured:  " & ex.Message, True)
         End Try
 
     End Sub
@@ -1138,7 +1137,7 @@ Partial Public Class FrmMain
 
             wndMessage(strMsg, "Add Programs Error")
 
-            Logs_Write("The following error occured:  " & ex.Message, True)
+            logs_Write("The following error occured:  " & ex.Message, True)
         End Try
 
     End Sub
@@ -1170,7 +1169,7 @@ Partial Public Class FrmMain
 
             wndMessage(strMsg, "Add Programs Error")
 
-            Logs_Write("The following error occured:  " & ex.Message, True)
+            logs_Write("The following error occured:  " & ex.Message, True)
         End Try
 
     End Sub

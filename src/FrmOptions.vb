@@ -28,21 +28,21 @@ Public Class FrmOptions
             oXML.Write("Defaults", "NumberofTimesToWipe", nudWipeFiles.Value.ToString)
             oXML.Write("Defaults", "NumberofTimesToEncrypt", nudEncryptFiles.Value.ToString)
 
-            oXML.Write("Settings", "RecentFilenamesAllowed", txtRecentFiles.Value.ToString)
-            oXML.Write("Settings", "RecentListsAllowed", txtRecentLists.Value.ToString)
+            oXML.Write("Settings", "RecentFilenamesAllowed", nudRecentFiles.Value.ToString)
+            oXML.Write("Settings", "RecentListsAllowed", nudRecentLists.Value.ToString)
             ' The running limits change here as well as in the file, so they take effect without a
             ' restart.
-            intMAXFILES = CInt(txtRecentFiles.Value)
-            intMAXLISTS = CInt(txtRecentLists.Value)
+            intMAXFILES = CInt(nudRecentFiles.Value)
+            intMAXLISTS = CInt(nudRecentLists.Value)
 
             ' On load, READ takes this choice from reg_Exists("fsLock"), not from the
             ' StartWithWindowsSession key written below.
             If rbEnableWS.Checked Then
                 reg_AddStartup("fsLock", My.Application.Info.DirectoryPath & "\fslock.exe")
-                oXML.Write("Settings", "StartWithWindowsSession", CInt(1).ToString)
+                oXML.Write("Settings", "StartWithWindowsSession", "1")
             Else
                 reg_AddStartup("fsLock", "")
-                oXML.Write("Settings", "StartWithWindowsSession", CInt(0).ToString)
+                oXML.Write("Settings", "StartWithWindowsSession", "0")
             End If
 
             oXML.Write("Launching", "Normally", CInt(rbNormally.Checked).ToString)
@@ -75,9 +75,9 @@ Public Class FrmOptions
             ' These steps apply the new settings to the open main window right away.
             SetupLogs()
             If chkShowToolTips.Checked = True Then
-                wndMain.ttTooltop.Active = True
+                wndMain.ttToolTip.Active = True
             Else
-                wndMain.ttTooltop.Active = False
+                wndMain.ttToolTip.Active = False
             End If
             If chkUseSystemTraySupport.Checked Then
                 wndMain.niSystemTray.Visible = True
@@ -147,8 +147,8 @@ Public Class FrmOptions
 
         ' These controls keep the NumericUpDown default range of 0..100. A stored value above 100,
         ' or below 0, throws.
-        txtRecentFiles.Value = CInt(oXML.Read("Settings", "RecentFilenamesAllowed", "30"))
-        txtRecentLists.Value = CInt(oXML.Read("Settings", "RecentListsAllowed", "30"))
+        nudRecentFiles.Value = CInt(oXML.Read("Settings", "RecentFilenamesAllowed", "30"))
+        nudRecentLists.Value = CInt(oXML.Read("Settings", "RecentListsAllowed", "30"))
 
         ' Checking rbDisableWS raises its CheckedChanged, which disables the launching options.
         If reg_Exists("fsLock") Then rbEnableWS.Checked = True Else rbDisableWS.Checked = True

@@ -42,7 +42,6 @@ Partial Module modRecentFilenames
 
         For i = 1 To intMAXFILES
             strText = oXML.Read("RecentFilenames", "Filename" & i, "")
-            If strText <> "" Then strText = strText
             If strText <> "" Then bIsClear = False
         Next
 
@@ -109,7 +108,6 @@ Partial Module modRecentFilenames
         ' check if most recently closed file already exist in list 
         For i = 1 To intMAXFILES
             strText(i) = oXML.Read("RecentFilenames", "Filename" & i, "")
-            If strText(i) <> "" Then strText(i) = strText(i)
             If LCase(strText(i)) = LCase(strFilename) Then Exit Sub
         Next
 

@@ -41,7 +41,6 @@ Partial Module modRecentLists
 
         For i = 1 To intMAXLISTS
             strText = oXML.Read("RecentLists", "List" & i, "")
-            If strText <> "" Then strText = strText
             If strText <> "" Then bIsClear = False
         Next
 
@@ -106,7 +105,6 @@ Partial Module modRecentLists
         ' check if most recently closed file already exist in list 
         For i = 1 To intMAXLISTS
             strText(i) = oXML.Read("RecentLists", "List" & i, "")
-            If strText(i) <> "" Then strText(i) = strText(i)
             If LCase(strText(i)) = LCase(strFilename) Then Exit Sub
         Next
 
